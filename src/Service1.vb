@@ -59,7 +59,11 @@ Public Class Service1
             RRdata.EventLog1 = New EventLog()
             RRdata.EventLog1.Source = "JalbeDex"
 
-            RRdata.EventLog1.ModifyOverflowPolicy(OverflowAction.OverwriteAsNeeded, 1)
+            Try
+                RRdata.EventLog1.ModifyOverflowPolicy(OverflowAction.OverwriteAsNeeded, 1)
+            Catch ex As NotSupportedException
+                'A file-based event log (Mono's) keeps no overflow policy
+            End Try
 
             'Get the Configuration data for the instance (from the GarteLix.exe.Config file). Also gets the Windows service name
             'This is used to separate the Config data for a number of instances

@@ -102,12 +102,12 @@ Public Class SharpSpring
         Dim todaysdate As String = Date.Today.ToString("yyyy-MM-dd")
 
         Using connection As New SqlConnection(connectionString)
+            Dim command As New SqlCommand("", connection)
 
             Try
 
                 connection.Open()
 
-                Dim command As New SqlCommand("", connection)
 
                 Dim counter As Integer = 0
 
