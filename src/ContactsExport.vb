@@ -77,9 +77,6 @@ Public Class ContactsExport
         Catch ex As Exception
             EventLog1.WriteEntry("Error in Export Contacts " & ex.ToString)
 
-        Finally
-            ' The queue client is disposed here, after the contacts pass.
-            If sqs IsNot Nothing Then sqs.Dispose()
         End Try
     End Sub
 
@@ -304,6 +301,9 @@ Public Class ContactsExport
 
         Catch ex As Exception
             EventLog1.WriteEntry("Error in Export Contract Details " & ex.ToString)
+        Finally
+            ' The queue client is disposed here, after the last pass (contracts).
+            If sqs IsNot Nothing Then sqs.Dispose()
         End Try
     End Sub
 

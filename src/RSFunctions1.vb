@@ -1031,7 +1031,7 @@ Public Class RSFunctions1
 
 
                 For Each vacRow As DataRow In vacanciesTable.Rows
-                    jobRows = eventsTable.Select(String.Format("Jobnumber  = N'{0}'", vacRow(0)))
+                    jobRows = eventsTable.Select(String.Format("Jobnumber  = '{0}'", vacRow(0)))
                     If jobRows.Length = 0 Then
                         Continue For
                     End If

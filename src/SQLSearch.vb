@@ -669,11 +669,11 @@ Public Class SQLSearch
             params("Table") = tableName
             params("Radius") = item.Oper
             params("Operator") = "<="
-            params("AccessControl") = ""
+            params("TeamCode") = ""
             ' Oper holds the radius in miles; the SQL path compares kilometres, so a radius of
             ' 10 becomes 16.
             Dim kms As Integer = CInt(item.Oper * 1.6)
-            If applyTeamRules And Not String.IsNullOrEmpty(searchObj.TeamCode) Then params("AccessControl") = searchObj.TeamCode
+            If applyTeamRules And Not String.IsNullOrEmpty(searchObj.TeamCode) Then params("TeamCode") = searchObj.TeamCode
 
             Dim posSearch As String = Nothing
             Dim PostcodesTable As String = Nothing

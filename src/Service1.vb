@@ -274,6 +274,7 @@ Public Class Service1
             RemotingConfiguration.RegisterWellKnownServiceType(GetType(RSProperties1), "RSProperties1.rem", WellKnownObjectMode.SingleCall)
             RemotingConfiguration.RegisterWellKnownServiceType(GetType(RSFiles1), "RSFiles1.rem", WellKnownObjectMode.SingleCall)
             RemotingConfiguration.RegisterWellKnownServiceType(GetType(WDS1), "WDS1.rem", WellKnownObjectMode.SingleCall)
+            RemotingConfiguration.RegisterWellKnownServiceType(GetType(Invoicing), "Invoicing.rem", WellKnownObjectMode.SingleCall)
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry("Error in Remoting Setup in " & instanceName & "  " & ex.ToString)

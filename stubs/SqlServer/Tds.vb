@@ -112,6 +112,7 @@ Public Class TdsConnection
 
     Private Sub Send(w As TokenWriter, Optional type As Byte = 4)
         Dim data = w.ToArray()
+        If Environment.GetEnvironmentVariable("SQLSTANDIN_TRACE") = "2" Then Console.Error.WriteLine("OUT " & BitConverter.ToString(data))
         Dim max = packetSize - 8, off = 0, id As Byte = 1
         Do
             Dim n = Math.Min(max, data.Length - off)
@@ -126,6 +127,18 @@ Public Class TdsConnection
             If last Then Exit Do
         Loop
     End Sub
+
+    ' An ATTENTION packet (type 6) is waiting on the socket, or the client has gone: the running statement stops.
+    Private Function AttentionWaiting() As Boolean
+        Try
+            If client.Available = 0 Then Return client.Client.Poll(0, SelectMode.SelectRead)
+            If client.Available < 8 Then Return False
+            Dim b(0) As Byte
+            Return client.Client.Receive(b, 0, 1, SocketFlags.Peek) = 1 AndAlso b(0) = 6
+        Catch ex As Exception
+            Return True
+        End Try
+    End Function
 
     Private Sub SendPrelogin()
         ' options: VERSION(6), ENCRYPTION(1) = ENCRYPT_NOT_SUP, INSTOPT(1), THREADID(0), MARS(1)
@@ -152,8 +165,17 @@ Public Class TdsConnection
         Dim requested = BitConverter.ToInt32(data, 8)
         Dim db = UStr(data, 68)
         If db = "" Then db = "master"
-        session = New Session(dataFolder, schemaScript, db)
         Dim w As New TokenWriter()
+        Try
+            session = New Session(dataFolder, schemaScript, db)
+            session.CancelRequested = AddressOf AttentionWaiting
+        Catch ex As Exception
+            Console.Error.WriteLine("cannot open database " & db & ": " & ex.ToString())
+            WriteError(w, New SqlError("Cannot open database '" & db & "' requested by the login. " & ex.Message, 4060))
+            w.Done(&HFD, 2, 0, 0)
+            Send(w)
+            Return
+        End Try
         w.EnvChange(1, db, "master")
         w.B(&HE3) : w.U16(8) : w.B(7) : w.B(5) : w.Bytes(Collation) : w.B(0)
         If requested >= 512 AndAlso requested <= 32767 Then
@@ -492,7 +514,7 @@ Public Class TokenWriter
         B(&H81) : U16(cols.Count)
         For Each c In cols
             I32(0)
-            Dim flags = If(c.Nullable, 1, 0) Or If(c.Identity, &H10, 0) Or If(c.BaseTable IsNot Nothing AndAlso Not c.Identity, &H4, 0)
+            Dim flags = If(c.Nullable, 1, 0) Or If(c.Identity, &H10, 0) Or If(c.BaseTable IsNot Nothing AndAlso Not c.Identity, &H8, 0)
             U16(flags)
             Select Case c.Kind
                 Case "int" : B(&H26) : B(4)
@@ -545,16 +567,27 @@ Public Class TokenWriter
         For i = 0 To cols.Count - 1
             Dim c = cols(i), v = vals(i)
             Dim isNull = v Is Nothing OrElse TypeOf v Is DBNull
+            ' a NOT NULL column of a fixed-length type goes without the length byte (the client reads INT4, BIT, DATETIME, FLT8, MONEY)
+            Dim fixedLen = Not c.Nullable AndAlso c.Kind <> "decimal" AndAlso c.Kind <> "guid" AndAlso c.Kind <> "nvarchar" AndAlso c.Kind <> "varbinary"
+            If fixedLen AndAlso isNull Then
+                v = If(c.Kind = "datetime", CObj(New DateTime(1900, 1, 1)), CObj(0)) : isNull = False
+            End If
             Select Case c.Kind
                 Case "int", "bigint", "smallint", "tinyint"
                     Dim n = If(c.Kind = "int", 4, If(c.Kind = "bigint", 8, If(c.Kind = "smallint", 2, 1)))
                     If isNull Then
                         B(0)
                     Else
-                        B(CByte(n)) : Dim bs = BitConverter.GetBytes(CLng(v)) : ms.Write(bs, 0, n)
+                        If Not fixedLen Then B(CByte(n))
+                        Dim bs = BitConverter.GetBytes(CLng(v)) : ms.Write(bs, 0, n)
                     End If
                 Case "bit"
-                    If isNull Then B(0) Else B(1) : B(If(CBool(v), CByte(1), CByte(0)))
+                    If isNull Then
+                        B(0)
+                    Else
+                        If Not fixedLen Then B(1)
+                        B(If(CBool(v), CByte(1), CByte(0)))
+                    End If
                 Case "datetime"
                     If isNull Then
                         B(0)
@@ -562,16 +595,23 @@ Public Class TokenWriter
                         Dim d = CDate(v)
                         Dim days = CInt((d.Date - New DateTime(1900, 1, 1)).TotalDays)
                         Dim ticks = CUInt(Math.Round(d.TimeOfDay.TotalMilliseconds * 0.3))
-                        B(8) : I32(days) : Bytes(BitConverter.GetBytes(ticks))
+                        If Not fixedLen Then B(8)
+                        I32(days) : Bytes(BitConverter.GetBytes(ticks))
                     End If
                 Case "float"
-                    If isNull Then B(0) Else B(8) : Bytes(BitConverter.GetBytes(CDbl(v)))
+                    If isNull Then
+                        B(0)
+                    Else
+                        If Not fixedLen Then B(8)
+                        Bytes(BitConverter.GetBytes(CDbl(v)))
+                    End If
                 Case "money"
                     If isNull Then
                         B(0)
                     Else
                         Dim m = CLng(Math.Round(CDec(v) * 10000D))
-                        B(8) : I32(CInt(m >> 32)) : Bytes(BitConverter.GetBytes(CUInt(m And &HFFFFFFFFL)))
+                        If Not fixedLen Then B(8)
+                        I32(CInt(m >> 32)) : Bytes(BitConverter.GetBytes(CUInt(m And &HFFFFFFFFL)))
                     End If
                 Case "decimal"
                     If isNull Then
