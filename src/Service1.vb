@@ -259,7 +259,7 @@ Public Class Service1
                     properties("typeFilterLevel") = Runtime.Serialization.Formatters.TypeFilterLevel.Low
                     properties("ref") = "ipc"
 
-                    ChannelServices.RegisterChannel(New IpcServerChannel(properties, Nothing, Nothing), False)
+                    ChannelServices.RegisterChannel(New IpcServerChannel(properties, Nothing), False)
                     RRdata.EventLog1.WriteEntry("IPC Channel Registered")
                 End If
             Catch ex As Exception
