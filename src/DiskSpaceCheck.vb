@@ -10,9 +10,8 @@ Public Class DiskSpaceCheck
             Dim servRow As DataRow = servRows(0)
             ' UsersLicenced counts GiB: 5 gives 5 * 1073741824 = 5368709120 bytes.
             Dim usersLicenced As Long = CInt(servRow("UsersLicenced")) * 1073741824L
-            ' Compared lower-case with DriveInfo.Name, such as "c:\"; a path shorter than three
-            ' characters throws and is logged.
-            Dim checkDrive As Object = RRdata.dataDrive.Substring(0, 3).ToLower
+            ' Compared lower-case with DriveInfo.Name, such as "c:\" (under Mono the mount point "/").
+            Dim checkDrive As Object = IO.Path.GetPathRoot(RRdata.dataDrive).ToLower
             For Each drive As IO.DriveInfo In System.IO.DriveInfo.GetDrives
                 If Object.Equals(drive.Name.ToLower, checkDrive) Then
                     If drive.AvailableFreeSpace < usersLicenced Then SendEmail(servRow)
@@ -25,7 +24,7 @@ Public Class DiskSpaceCheck
     End Sub
 
     ''' <summary>
-    ''' Description is the recipient, ConnectionString the SMTP host on port 25.
+    ''' Description is the recipient, ConnectionString the SMTP host, on port 25 unless given as host:port.
     ''' </summary>
     Private Sub SendEmail(ByRef dr As DataRow)
         Dim smsMessage As System.Net.Mail.MailMessage = Nothing
@@ -37,7 +36,8 @@ Public Class DiskSpaceCheck
             smsMessage.IsBodyHtml = False
             smsMessage.Body = ""
             smsMessage.To.Add(New System.Net.Mail.MailAddress(dr("Description").ToString))
-            smsClient = New System.Net.Mail.SmtpClient(dr("ConnectionString").ToString, 25)
+            Dim host() As String = dr("ConnectionString").ToString.Split(":"c)
+            smsClient = New System.Net.Mail.SmtpClient(host(0), If(host.Length > 1, CInt(host(1)), 25))
             smsClient.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
             smsClient.UseDefaultCredentials = False
             smsClient.Credentials = New System.Net.NetworkCredential(dr("LogonName").ToString, dr("Password").ToString)
