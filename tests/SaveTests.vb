@@ -173,15 +173,17 @@ Public Class SaveTests
         Dim k = NewId()
         Dim inv = Remote(Of Invoicing)()
         Dim ds = inv.GetInvoiceSet(Nothing)
-        ds.Tables("Invoices").Rows.Add(k).Item("InvoiceNumber") = "INV-" & k
+        Dim r = ds.Tables("Invoices").Rows.Add(k)
+        r("InvoiceNumber") = "INV-" & k : r("InvoiceNetTotal") = 1234.56D : r("CurrencyRate") = 1.2345D : r("ReadOnly") = True : r("InvoiceDate") = New Date(2026, 12, 1)
         ds.Tables("InvoiceItems").Rows.Add(k & "i").Item("InvoiceId") = k
         ds.Tables.Add(Remote(Of RSProperties1)().GetEmptyTable("Users"))
         ds.Tables("Users").Rows.Add(k & "u").Item("UserName") = k & "user"
         Assert.Null(inv.SaveInvoices(ds, Date.Now))
 
         Dim saved = inv.GetInvoiceSet(k)
-        Assert.Equal("INV-" & k, saved.Tables("Invoices").Rows(0)("InvoiceNumber"))
-        Assert.Equal(Date.Today, CDate(saved.Tables("Invoices").Rows(0)("Lastupdate")).Date)
+        Dim i = saved.Tables("Invoices").Rows(0)
+        Assert.Equal({"INV-" & k, 1234.56D, 1.2345D, True, New Date(2026, 12, 1)}, {i("InvoiceNumber"), i("InvoiceNetTotal"), i("CurrencyRate"), i("ReadOnly"), i("InvoiceDate")})
+        Assert.Equal(Date.Today, CDate(i("Lastupdate")).Date)
         Assert.Equal(k & "i", saved.Tables("InvoiceItems").Rows(0)("InvoiceItemId"))
         Assert.Single(RRdata.dsClientData.Tables("Users").Select("UserName = '" & k & "user'"))
     End Sub
