@@ -24,7 +24,7 @@ Public Class DiskSpaceCheck
     End Sub
 
     ''' <summary>
-    ''' Description is the recipient, ConnectionString the SMTP host, on port 25 unless given as host:port.
+    ''' Description is the recipient, ConnectionString the SMTP host on port 25.
     ''' </summary>
     Private Sub SendEmail(ByRef dr As DataRow)
         Dim smsMessage As System.Net.Mail.MailMessage = Nothing
@@ -36,8 +36,7 @@ Public Class DiskSpaceCheck
             smsMessage.IsBodyHtml = False
             smsMessage.Body = ""
             smsMessage.To.Add(New System.Net.Mail.MailAddress(dr("Description").ToString))
-            Dim host() As String = dr("ConnectionString").ToString.Split(":"c)
-            smsClient = New System.Net.Mail.SmtpClient(host(0), If(host.Length > 1, CInt(host(1)), 25))
+            smsClient = New System.Net.Mail.SmtpClient(dr("ConnectionString").ToString, 25)
             smsClient.DeliveryMethod = System.Net.Mail.SmtpDeliveryMethod.Network
             smsClient.UseDefaultCredentials = False
             smsClient.Credentials = New System.Net.NetworkCredential(dr("LogonName").ToString, dr("Password").ToString)

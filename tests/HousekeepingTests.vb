@@ -173,7 +173,7 @@ Public Class HousekeepingTests
 
     ' Mails the SMTP stand-in received for the recipient after run, with an ST49 row of that threshold (GiB).
     Friend Function DiskMails(recipient As String, gib As Integer, run As Action) As Integer
-        Db.Exec("INSERT INTO Services (ServiceId, ServiceType, ConnectionString, Description, UsersLicenced) VALUES ('gx8-st49', 49, '127.0.0.1:2525', @p0, @p1)", recipient, gib)
+        Db.Exec("INSERT INTO Services (ServiceId, ServiceType, ConnectionString, Description, UsersLicenced) VALUES ('gx8-st49', 49, '127.0.0.1', @p0, @p1)", recipient, gib)
         Try
             Menus()
             run()
