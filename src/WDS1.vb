@@ -418,8 +418,8 @@ Public Class WDS1
                         newRow(1) = dr(1)
                         newRow(2) = dr("DisplayName").ToString()
                         newRow(3) = dr("Type").ToString()
-                        newRow(4) = dr("LastName").ToString()
-                        newRow(5) = dr("UserName").ToString()
+                        newRow(4) = dr("UserName").ToString()
+                        newRow(5) = dr("LastName").ToString()
                         newRow(6) = dr("Company").ToString()
                         newRow(7) = dr("JobTitle").ToString
                         newRow(8) = dr("EMail").ToString()
