@@ -35,6 +35,7 @@ Public Class ReadTests
         Exec("INSERT INTO Addresses (AddressId, ContactId, City) VALUES (@p0, @p1, N'Leeds')", NewId(), client)
         Exec("INSERT INTO ClientTerms (ContactId, VATNo) VALUES (@p0, N'GB1')", client)
         AddVacancy(job, client, "Acme", "r4user")
+        Exec("INSERT INTO Attachments (AttachmentId, Id, Type, AttachmentType, Ref) VALUES (@p0, @p1, 1, 5, @p2)", NewId(), job, client)
         Exec("INSERT INTO Candidates (ContactId, NINumber) VALUES (@p0, N'AB1')", cand)
         Exec("INSERT INTO BankDetails (BankDetailsId, BankName) VALUES (@p0, N'Bank')", cand)
         Exec("INSERT INTO CandidateRefs (RefsId) VALUES (@p0)", cand)
@@ -48,6 +49,7 @@ Public Class ReadTests
         Assert.Equal("Leeds", ds.Tables("Addresses").Rows(0)("City"))
         Assert.Equal("GB1", ds.Tables("ClientTerms").Rows(0)("VATNo"))
         Assert.Equal(job, ds.Tables("Vacancies").Rows.Cast(Of DataRow).Single()("JobNumber"))
+        Assert.Equal(job, ds.Tables("Attachments").Rows.Cast(Of DataRow).Single()("Id"))
 
         ds = f.GetContactSet(cand)
         Assert.Equal("AB1", ds.Tables("Candidates").Rows(0)("NINumber"))
