@@ -215,7 +215,7 @@ CREATE TABLE [Vacancies] (
   [Sector] nvarchar(100) NULL,
   [Company] nvarchar(100) NULL,
   [Location] nvarchar(50) NULL,
-  [RegDate] datetime NOT NULL,
+  [RegDate] datetime NULL,
   [VacancyType] nvarchar(40) NULL,
   [VacancyDetails] nvarchar(MAX) NULL,
   [KeySkills] nvarchar(500) NULL,

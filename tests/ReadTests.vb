@@ -101,7 +101,7 @@ Public Class ReadTests
     <Fact>
     Public Sub EmptyIdsGiveNewKeyedRows()
         Dim f As New RSFunctions1
-        For Each t In {f.GetContactSet("").Tables("Contacts"), f.GetCompanySet("", "").Tables("Companies"), f.NewEntry("Contacts")}
+        For Each t In {f.GetContactSet("").Tables("Contacts"), f.GetCompanySet("", "").Tables("Companies"), f.GetVacancySet("").Tables("Vacancies"), f.NewEntry("Contacts")}
             Assert.Matches("^\d{6}-\d{4}-" & KeyDay() & "$", t.Rows.Cast(Of DataRow).Single()(0).ToString)
         Next
     End Sub
