@@ -188,7 +188,7 @@ Public Class WDS1
                 connection.Open()
                 'Get the grid coordinates of the search centre
                 Dim geoCodeHash As System.Collections.Hashtable
-                geoCodeHash = GetGeoCodes(proximityParams("CentreCode"), database)  ' Returns Nothing if the postcode is not found
+                geoCodeHash = GetGeoCodes(proximityParams("CentreCode"), database)  ' No coordinates (0) if the postcode is not found
                 cx = geoCodeHash("XCoord")
                 cy = geoCodeHash("YCoord")
                 If cx = 0 Then
@@ -216,13 +216,13 @@ Public Class WDS1
                         gN = CInt(reader.Item(gposN))
                     End If
                     cid = reader.GetString(0)
-                    If gE <> 0 Then
+                    If cid <> "" Then
                         If gE = 0 Then
                             pc = reader.Item("Postcode").ToString.Trim
                             If Not String.IsNullOrWhiteSpace(pc) Then
                                 'get the contact's geoCodes
                                 Dim cGeoCode As System.Collections.Hashtable
-                                cGeoCode = GetGeoCodes(pc, database)    'Returns Nothing if the postcode is not found
+                                cGeoCode = GetGeoCodes(pc, database)    'No coordinates (0) if the postcode is not found
                                 gE = cGeoCode("XCoord")
                                 gN = cGeoCode("YCoord")
                                 ' update the postcode table 
@@ -367,7 +367,7 @@ Public Class WDS1
                     cLat = dr("Latitude")
                     cLong = dr("Longitude")
                 Else
-                    Return Nothing
+                    Return geoCodes
                 End If
                 geoCodes.Add("District", district)
                 geoCodes.Add("XCoord", cX)
