@@ -694,6 +694,7 @@ Public Class SQLSearch
                     params("Database") = 1
                     posSearch = String.Format("{0}.Longitude > 5.7", tableName)
                     PostcodesTable = "GeoPostcodesD"
+                    adjust = 0.625
                     ' With IsSolneVex set, D and US searches use the Haversine path instead of
                     ' SQL Server geography.
                     If IsSolneVex Then
@@ -739,9 +740,8 @@ Public Class SQLSearch
             ClearRankFields()
             For Each dr As DataRow In dtResults.Rows
                 ' Distance1 is in kilometres, and adjust of 0.625 (1/1.6) turns it back into
-                ' miles: 20 km gives 12.5, which Convert.ToInt32 rounds to even, so 12. For
-                ' proximity-d, adjust stays 0 and every Distance comes out 0. This loop must
-                ' run after ClearRankFields, which zeroes Distance.
+                ' miles: 20 km gives 12.5, which Convert.ToInt32 rounds to even, so 12. This
+                ' loop must run after ClearRankFields, which zeroes Distance.
                 dr("Distance") = Convert.ToInt32(CDec(dr("Distance1")) * adjust)
             Next
             ' Removing Distance1 and accepting changes leaves the results in the same schema

@@ -158,12 +158,14 @@ Public Class SearchTests
         Assert.Empty(Ids(DBSearch("a", ItemRows(NewId(), {"a", "TempsUnknown", "", "", "2027-01-04"})), c))
     End Sub
 
-    <Fact>
-    Public Sub ProximityUSKeepsThoseWithinRadiusWithTheirDistance()
-        Dim centre = GeoRow("GeoPostcodesUS", "U" & NewId().Substring(2, 8), 40.0, -100.0)
-        Dim near = Candidate("Driver", Nothing, 40.1, -100.0), far = Candidate("Driver", Nothing, 40.2, -100.0)
+    <Theory>
+    <InlineData("Proximity-D", "GeoPostcodesD", 52.5, 13.4)>
+    <InlineData("Proximity-US", "GeoPostcodesUS", 40.0, -100.0)>
+    Public Sub ProximityKeepsThoseWithinRadiusWithTheirDistance(type As String, table As String, lat As Double, lng As Double)
+        Dim centre = GeoRow(table, "P" & NewId().Substring(2, 8), lat, lng)
+        Dim near = Candidate("Driver", Nothing, lat + 0.1, lng), far = Candidate("Driver", Nothing, lat + 0.2, lng)
         ' 10 miles is 16 km; 0.1 degree of latitude is 11 km, 7 miles.
-        Dim r = DBSearch("p", ItemRows(NewId(), {"p", "Proximity-US", "", "10", centre}))
+        Dim r = DBSearch("p", ItemRows(NewId(), {"p", type, "", "10", centre}))
         Assert.Equal({near}, Ids(r, near, far))
         Assert.Equal(7, CInt(r.Rows.Find(near)("Distance")))
     End Sub
