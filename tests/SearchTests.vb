@@ -29,8 +29,8 @@ Public Class SearchTests
         Return dt
     End Function
 
-    Friend Shared Function DBSearch(expr As String, items As DataTable, Optional searchFor As String = "Candidates") As DataTable
-        Dim p As New Hashtable From {{"Name", "t"}, {"SearchId", items.Rows(0)("SearchId")}, {"SearchTable", "Contacts"}, {"SearchFor", searchFor},
+    Friend Shared Function DBSearch(expr As String, items As DataTable) As DataTable
+        Dim p As New Hashtable From {{"Name", "t"}, {"SearchId", items.Rows(0)("SearchId")}, {"SearchTable", "Contacts"}, {"SearchFor", "Candidates"},
                                      {"SearchString", expr}, {"IncludePlaced", False}, {"Originator", "s7user"}}
         Return Wds().DBSearch(p, items)
     End Function
