@@ -16,7 +16,7 @@ Public Class RSFileWatcher
             RSWatcher = New IO.FileSystemWatcher()
 
             ' Set the path.
-            RSWatcher.Path = RRdata.RSFolder & "CVDatabase\"
+            RSWatcher.Path = IO.Path.GetFullPath(RRdata.RSFolder & "CVDatabase\")
             ' Files in subfolders raise events too, and their immediate parent folder becomes the
             ' Folder value.
             RSWatcher.IncludeSubdirectories = True
@@ -35,7 +35,7 @@ Public Class RSFileWatcher
             ' Save all CVs watching
             RSWatcher1 = New IO.FileSystemWatcher()
 
-            RSWatcher1.Path = RRdata.RSFolder & "CandidatesCVs\"
+            RSWatcher1.Path = IO.Path.GetFullPath(RRdata.RSFolder & "CandidatesCVs\")
             RSWatcher1.IncludeSubdirectories = True
 
             ' Filter CV 
@@ -73,7 +73,7 @@ Public Class RSFileWatcher
             ' Status is True only when the lower-cased full path does not contain "cvdatab".
             If e.FullPath.ToLower.IndexOf("cvdatab") < 0 Then tempStatus = True
 
-            Dim tempFolderpath() As String = e.FullPath.Split("\")
+            Dim tempFolderpath() As String = e.FullPath.Split(IO.Path.DirectorySeparatorChar)
             ' The second-to-last path segment is the parent folder, e.g.
             ' ...\CandidatesCVs\Smith\cv.doc gives "Smith".
             Dim folder As String = tempFolderpath(tempFolderpath.Length - 2)
@@ -122,7 +122,7 @@ Public Class RSFileWatcher
             ' Specify what is done when a file is created, 
             '   changed, or deleted.
 
-            Dim tempFolderpath() As String = e.FullPath.Split("\")
+            Dim tempFolderpath() As String = e.FullPath.Split(IO.Path.DirectorySeparatorChar)
             Dim folder As String = tempFolderpath(tempFolderpath.Length - 2)
 
             Dim dr() As DataRow = RRdata.dtCVs.Select(String.Format("Filename = '{0}' AND Folder = '{1}' ", IO.Path.GetFileName(e.FullPath).Replace("'", "''"), folder.Replace("'", "''")))

@@ -124,6 +124,8 @@ Public Class Session
 
     Private Sub Statement(t As List(Of Tok), results As List(Of StmtResult))
         Dim w = If(t(0).Kind = TokKind.Word, t(0).Text.ToUpperInvariant(), "")
+        ' A procedure called without EXEC (allowed as a batch's first statement).
+        If w.StartsWith("SP_") Then t.Insert(0, New Tok(TokKind.Word, "EXEC")) : w = "EXEC"
         Select Case w
             Case "SET"
                 If t.Count > 2 AndAlso t(1).Kind = TokKind.Var Then
