@@ -40,9 +40,9 @@ Public Class OutsideTests
     Public Sub ImportRoutesQueuedMessagesToContactsBankDetailsAndContracts()
         Dim id = NewId("I")
         Dim url = NewQueue()
-        Send(url, New ContactEx With {.ContactId = id, .Descriptor = 2, .Username = "Admin", .DisplayName = "Ian Import", .NINumber = "CD654321A", .RegDate = #2026-01-02#})
+        Send(url, New ContactEx With {.ContactId = id, .Descriptor = 2, .Username = "Admin", .DisplayName = "Ian Import", .NINumber = "CD654321A", .DoB = #1990-05-06#, .RegDate = #2026-01-02#})
         Send(url, New BankingItem With {.BankDetailsId = id, .BankName = "Gx Bank"})
-        Send(url, New ContractItem With {.ContractId = id, .OperativeId = id, .CompanyName = "Gx Ltd", .RegDate = #2026-01-02#})
+        Send(url, New ContractItem With {.ContractId = id, .OperativeId = id, .CompanyName = "Gx Ltd", .StartDate = #2026-12-01#, .EndDate = #2027-03-01#, .RegDate = #2026-01-02#})
 
         Tick(Service(40, url))
 
@@ -61,7 +61,7 @@ Public Class OutsideTests
         Dim url = NewQueue()
         Db.Exec("Insert Into Contacts (ContactId, Descriptor, DisplayName) Values (@p0, 2, 'Old Name')", id)
         Db.Exec("Insert Into Candidates (ContactId) Values (@p0)", id)
-        Send(url, New ContactEx With {.ContactId = id, .Descriptor = 2, .Username = "Admin", .DisplayName = "New Name", .RegDate = #2026-01-02#})
+        Send(url, New ContactEx With {.ContactId = id, .Descriptor = 2, .Username = "Admin", .DisplayName = "New Name", .DoB = #1990-05-06#, .RegDate = #2026-01-02#})
 
         Tick(Service(40, url))
 
@@ -83,7 +83,7 @@ Public Class OutsideTests
         Dim table = Microsoft.WindowsAzure.Storage.CloudStorageAccount.Parse(Microsoft.Azure.CloudConfigurationManager.GetSetting("StorageConnectionString")).CreateCloudTableClient().GetTableReference("PendingConsents")
         table.CreateIfNotExists()
         For Each c In {Tuple.Create(accept, "accept"), Tuple.Create(delete, "Delete"), Tuple.Create(unsub, "unsubscribe")}
-            table.Execute(TableOperation.Insert(New ConsentRecord With {.PartitionKey = site, .RowKey = Guid.NewGuid.ToString, .Name = c.Item1, .Id = c.Item1.Replace("/", "Q"), .Consent = c.Item2}))
+            table.Execute(TableOperation.InsertOrReplace(New ConsentRecord With {.PartitionKey = site, .RowKey = Guid.NewGuid.ToString, .Name = c.Item1, .Id = c.Item1.Replace("/", "Q"), .Consent = c.Item2}))
         Next
         Db.Exec("Insert Into Settings (SettingsId, Id) Values (@p0, 178), (@p1, 177)", NewId("G"), NewId("G"))
         Try
