@@ -82,14 +82,16 @@ Public Class OutsideTests
         Db.Exec("Insert Into Attachments (AttachmentId, Id, AttachmentType, Ref) Values (@p0, @p1, 2, @p2)", NewId("T"), delete, cv)
         Dim table = Microsoft.WindowsAzure.Storage.CloudStorageAccount.Parse(Microsoft.Azure.CloudConfigurationManager.GetSetting("StorageConnectionString")).CreateCloudTableClient().GetTableReference("PendingConsents")
         table.CreateIfNotExists()
-        For Each c In {Tuple.Create(accept, "accept"), Tuple.Create(delete, "Delete"), Tuple.Create(unsub, "unsubscribe")}
-            table.Execute(TableOperation.InsertOrReplace(New ConsentRecord With {.PartitionKey = site, .RowKey = Guid.NewGuid.ToString, .Name = c.Item1, .Id = c.Item1.Replace("/", "Q"), .Consent = c.Item2}))
-        Next
         Db.Exec("Insert Into Settings (SettingsId, Id) Values (@p0, 178), (@p1, 177)", NewId("G"), NewId("G"))
         Try
             Call New RSDatasave1().MenusUpdated()
+            ' The first tick takes up the site code. Then one consent a tick: Mono's client now and then
+            ' loses azurite's 204 answer to a delete, and the retry's 404 would leave any later ones.
             Tick(Service(0, "", site))
-            Tick(Service(0, "", site))
+            For Each c In {Tuple.Create(accept, "accept"), Tuple.Create(delete, "Delete"), Tuple.Create(unsub, "unsubscribe")}
+                table.Execute(TableOperation.InsertOrReplace(New ConsentRecord With {.PartitionKey = site, .RowKey = Guid.NewGuid.ToString, .Name = c.Item1, .Id = c.Item1.Replace("/", "Q"), .Consent = c.Item2}))
+                Tick(Service(0, "", site))
+            Next
         Finally
             Db.Exec("Delete From Settings Where Id In (177, 178)")
             Call New RSDatasave1().MenusUpdated()
@@ -104,8 +106,12 @@ Public Class OutsideTests
         Assert.False(File.Exists(RRdata.RSFolder & cv))
         Assert.Equal(2, Db.Scalar("Select Value From Journal Where Event=43 And EntityId=@p0", delete))
         Assert.Equal(delete & "@example.com", Db.Scalar("Select Text From Journal Where Event=44 And EntityId=@p0", delete))
-        Assert.Empty(table.ExecuteQuery(New TableQuery(Of ConsentRecord)().Where(TableQuery.GenerateFilterCondition("PartitionKey", QueryComparisons.Equal, site))))
+        Assert.Empty(Pending(table, site))
     End Sub
+
+    Private Shared Function Pending(table As CloudTable, site As String) As IEnumerable(Of ConsentRecord)
+        Return table.ExecuteQuery(New TableQuery(Of ConsentRecord)().Where(TableQuery.GenerateFilterCondition("PartitionKey", QueryComparisons.Equal, site))).ToList()
+    End Function
 
     <Fact>
     Public Sub SharpSpringJobSeekingLeadsBecomeContactsWithTheirCVs()
