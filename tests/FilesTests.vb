@@ -1,6 +1,3 @@
-Imports System.Reflection
-Imports System.Runtime.Remoting.Channels
-Imports System.Runtime.Remoting.Channels.Tcp
 Imports System.Threading
 
 ''' <summary>
@@ -17,7 +14,7 @@ Public Class FilesTests
     ' J12: a client's file saved, read back, listed, moved and deleted through RSFiles1.rem.
     <Fact>
     Public Sub ClientFilesAreSavedReadListedAndDeleted()
-        Dim files = Remote(Of RSFiles1)("RSFiles1.rem")
+        Dim files = Remote(Of RSFiles1)()
         Dim name = Key()
         Assert.True(files.SaveFile("C:\Client\CustomData\" & name & ".bin", {1, 2, 3}))
         Assert.Equal(New Byte() {1, 2, 3}, files.GetFile("X:\Other\CustomData\" & name & ".bin"))
@@ -81,7 +78,7 @@ Public Class FilesTests
     ' J13: a CV dropped into a candidate's folder while the service runs is listed, and unlisted when deleted.
     <Fact>
     Public Sub CvAddedWhileRunningIsListedUntilDeleted()
-        Dim files = Remote(Of RSFiles1)("RSFiles1.rem")
+        Dim files = Remote(Of RSFiles1)()
         Assert.True(WaitFor(Function() RRdata.CVWatch IsNot Nothing, 60), "Timer3 did not start the CV watcher")
         Dim folder = Key()
         Dim cv = RRdata.RSFolder & "CandidatesCVs\" & folder & "\cv.doc"
@@ -161,7 +158,7 @@ Public Class FilesTests
         Dim id = Key()
         Db.Exec("Insert Into Services (ServiceId, ServiceType) Values (@p0, 6)", id)
         Try
-            Assert.True(Remote(Of RSDatasave1)("RSDatasave1.rem").BackupDatabase())
+            Assert.True(Remote(Of RSDatasave1)().BackupDatabase())
             Assert.Equal(id, SqliteScalar(RRdata.RSFolder & RRdata.dbName & ".bak", "Select ServiceId From Services Where ServiceType = 6"))
             Assert.Equal(Date.Today, CDate(Db.Scalar("Select LastBackup From Services Where ServiceId = @p0", id)).Date)
         Finally
@@ -172,29 +169,11 @@ Public Class FilesTests
     ''' <summary>Timer2's regular (not daily) round.</summary>
     Private Sub RunTimer2()
         RRdata.dbBackedUp = False
-        RRdata.dayNumber = Date.Now.DayOfYear
-        GetType(Service1).GetMethod("Timer2_Elapsed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fixture.Service, {Nothing, Nothing})
+        fixture.Service.Timer2Tick()
     End Sub
 
     Friend Shared Function Key() As String
         Return "gx" & Guid.NewGuid.ToString("N").Substring(0, 20)
-    End Function
-
-    Friend Shared Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10) As Boolean
-        Dim until = Environment.TickCount + seconds * 1000
-        Do Until condition()
-            If Environment.TickCount > until Then Return False
-            Thread.Sleep(100)
-        Loop
-        Return True
-    End Function
-
-    ''' <summary>A remoting proxy, as the client gets one, over the service's TCP channel.</summary>
-    Friend Shared Function Remote(Of T)(uri As String) As T
-        SyncLock GetType(FilesTests)
-            If ChannelServices.GetChannel("gx-files") Is Nothing Then ChannelServices.RegisterChannel(New TcpClientChannel("gx-files", Nothing), False)
-        End SyncLock
-        Return CType(Activator.GetObject(GetType(T), "tcp://127.0.0.1:28085/" & uri), T)
     End Function
 
     ''' <summary>One value from a SQLite file (Mono's own SQLite provider).</summary>

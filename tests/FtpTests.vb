@@ -40,10 +40,8 @@ Public Class FtpTests
 
     ''' <summary>The housekeeping timer on a new day, then its next tick.</summary>
     Private Sub NewDayThenTick()
-        Dim timer2 = GetType(Service1).GetMethod("Timer2_Elapsed", BindingFlags.NonPublic Or BindingFlags.Instance)
-        RRdata.dayNumber = 0
-        timer2.Invoke(fixture.Service, {Nothing, Nothing})
-        timer2.Invoke(fixture.Service, {Nothing, Nothing})
+        fixture.Service.Timer2Tick(newDay:=True)
+        fixture.Service.Timer2Tick()
     End Sub
 
     <Fact>

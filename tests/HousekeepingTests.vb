@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' Schema files, embargoes, clearances, status rules, assignment status and the disk-space mail (J2, J19-J24).
@@ -185,16 +184,11 @@ Public Class HousekeepingTests
     End Function
 
     Friend Sub DailyTick()
-        RRdata.dayNumber = 0
-        CallService("Timer2_Elapsed", Nothing, Nothing)
+        fx.Service.Timer2Tick(newDay:=True)
     End Sub
 
     Friend Sub Menus()
-        CallService("SetMenus")
-    End Sub
-
-    Friend Sub CallService(name As String, ParamArray args() As Object)
-        GetType(Service1).GetMethod(name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fx.Service, args)
+        fx.Service.SetMenus()
     End Sub
 
     Friend Sub Remove(table As String, key As String, id As String)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports Amazon.SQS
 Imports Amazon.SQS.Model
 Imports Microsoft.WindowsAzure.Storage.Table
@@ -146,8 +145,7 @@ Public Class OutsideTests
             services.Rows.Add(r)
         Next
         Try
-            RRdata.dayNumber = Date.Now.DayOfYear
-            GetType(Service1).GetMethod("Timer2_Elapsed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(fixture.Service, {Nothing, Nothing})
+            fixture.Service.Timer2Tick()
         Finally
             For Each r In rows
                 services.Rows.Remove(r)

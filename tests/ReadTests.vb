@@ -1,5 +1,3 @@
-Imports System.Runtime.Remoting.Channels
-Imports System.Runtime.Remoting.Channels.Tcp
 
 ''' <summary>
 ''' The client's reads (J3-J7, J16) through the remoting objects the service registers, on rows each test inserts.
@@ -222,8 +220,7 @@ Public Class ReadTests
     Public Sub TcpClientReadsAContact()
         Dim id = NewId()
         AddContact(id, 2, "Remote" & id)
-        If ChannelServices.GetChannel("r4tcp") Is Nothing Then ChannelServices.RegisterChannel(New TcpClientChannel("r4tcp", New BinaryClientFormatterSinkProvider), False)
-        Dim f = CType(Activator.GetObject(GetType(RSFunctions1), "tcp://127.0.0.1:28085/RSFunctions1.rem"), RSFunctions1)
+        Dim f = Remote(Of RSFunctions1)()
         Assert.True(Runtime.Remoting.RemotingServices.IsTransparentProxy(f))
         Assert.Equal("Remote" & id, f.GetContact(id).Rows(0)("LastName"))
     End Sub

@@ -1,6 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.Runtime.Remoting.Channels
-Imports System.Runtime.Remoting.Channels.Tcp
 
 ''' <summary>
 ''' Saves, deletes, reassignments, licence refusals and invoice saves, called as a client calls them:
@@ -190,16 +188,6 @@ Public Class SaveTests
 
     Friend Shared Function NewId() As String
         Return "t5" & Guid.NewGuid.ToString("N").Substring(0, 12)
-    End Function
-
-    ''' <summary>A proxy to the service's SingleCall object, over its TCP channel.</summary>
-    Friend Shared Function Remote(Of T)() As T
-        SyncLock GetType(SaveTests)
-            If ChannelServices.GetChannel("tests-tcp") Is Nothing Then
-                ChannelServices.RegisterChannel(New TcpClientChannel("tests-tcp", New BinaryClientFormatterSinkProvider), False)
-            End If
-        End SyncLock
-        Return CType(Activator.GetObject(GetType(T), "tcp://127.0.0.1:28085/" & GetType(T).Name & ".rem"), T) ' TCPChannelNo1 of tests/app.config
     End Function
 
     ''' <summary>Fills a client's table with the rows of the given keys, as a client holds them.</summary>

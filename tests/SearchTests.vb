@@ -4,10 +4,6 @@
 <Collection("service")>
 Public Class SearchTests
 
-    Friend Shared Function Wds() As WDS1
-        Return CType(Activator.GetObject(GetType(WDS1), "tcp://127.0.0.1:28085/WDS1.rem"), WDS1)
-    End Function
-
     Friend Shared Function NewId() As String
         Return "s7" & Guid.NewGuid.ToString("N").Substring(0, 14)
     End Function
@@ -32,7 +28,7 @@ Public Class SearchTests
     Friend Shared Function DBSearch(expr As String, items As DataTable) As DataTable
         Dim p As New Hashtable From {{"Name", "t"}, {"SearchId", items.Rows(0)("SearchId")}, {"SearchTable", "Contacts"}, {"SearchFor", "Candidates"},
                                      {"SearchString", expr}, {"IncludePlaced", False}, {"Originator", "s7user"}}
-        Return Wds().DBSearch(p, items)
+        Return Remote(Of WDS1)().DBSearch(p, items)
     End Function
 
     Friend Shared Function Ids(dt As DataTable, ParamArray mine() As String) As String()
@@ -103,7 +99,7 @@ Public Class SearchTests
         Dim cv = NewId()
         Db.Exec("INSERT INTO Attachments (AttachmentId, Id, AttachmentType, Filename) VALUES (@p0, @p1, 24, 'cv.rtf')", cv, uid)
         Call New RSDatasave1().MenusUpdated()
-        Dim ds = Wds().GetSearches("U" & t, "")
+        Dim ds = Remote(Of WDS1)().GetSearches("U" & t, "")
         Dim searches = ds.Tables("Searches").Rows.Cast(Of DataRow).Select(Function(r) CStr(r("SearchId"))).ToList()
         Assert.Contains(mine, searches)
         Assert.DoesNotContain(other, searches)
@@ -196,10 +192,10 @@ Public Class SearchTests
         Db.Exec("UPDATE Contacts SET Postcode = @p1 WHERE ContactId = @p0", unknown, "ZZZZ9 9ZZ")
         Db.Exec("UPDATE Contacts SET Postcode = @p1 WHERE ContactId = @p0", near, nearPc & " 1AA")
         Db.Exec("UPDATE Contacts SET GridEast = 406000, GridNorth = 308000 WHERE ContactId = @p0", far)
-        Dim geo = Wds().GetGeoCodes(centre & " 2BB")
+        Dim geo = Remote(Of WDS1)().GetGeoCodes(centre & " 2BB")
         Assert.Equal({400000, 300000}, {geo("XCoord"), geo("YCoord")})
         ' 5 miles is 8,000 m of grid: near is 5,000 m (3 miles) away, far 10,000 m.
-        Dim r = Wds().ProximitySearch(New Hashtable From {{"Database", 0}, {"Radius", 5}, {"Table", "Candidates"}, {"CentreCode", centre & " 2BB"}, {"Operator", "<="}})
+        Dim r = Remote(Of WDS1)().ProximitySearch(New Hashtable From {{"Database", 0}, {"Radius", 5}, {"Table", "Candidates"}, {"CentreCode", centre & " 2BB"}, {"Operator", "<="}})
         Assert.Equal({near}, Ids(r, unknown, near, far))
         Assert.Equal(3, CInt(r.Rows.Find(near)("Distance")))
         Assert.Equal(403000, CInt(Db.Scalar("SELECT GridEast FROM Contacts WHERE ContactId = @p0", near)))

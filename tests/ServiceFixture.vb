@@ -1,4 +1,8 @@
 Imports System.Data.SqlClient
+Imports System.Reflection
+Imports System.Runtime.Remoting.Channels
+Imports System.Runtime.Remoting.Channels.Tcp
+Imports System.Threading
 
 ''' <summary>
 ''' Starts the service once, through its own OnStart, against the stand-ins that tests/run starts.
@@ -16,6 +20,12 @@ Public Class TestService
 
     Public Sub Start()
         OnStart(Nothing)
+    End Sub
+
+    ''' <summary>One Timer2 tick: its daily branch on a new day, else its regular round.</summary>
+    Public Sub Timer2Tick(Optional newDay As Boolean = False)
+        RRdata.dayNumber = If(newDay, 0, Date.Now.DayOfYear)
+        GetType(Service1).GetMethod("Timer2_Elapsed", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Me, {Nothing, Nothing})
     End Sub
 End Class
 
@@ -52,6 +62,26 @@ Public Module Db
     Public Function Scalar(sql As String, ParamArray values() As Object) As Object
         Dim dt = Table(sql, values)
         Return If(dt.Rows.Count = 0, Nothing, dt.Rows(0)(0))
+    End Function
+
+    ''' <summary>A proxy to the service's SingleCall object of type T, over its TCP channel (TCPChannelNo1 of tests/app.config).</summary>
+    Public Function Remote(Of T)() As T
+        SyncLock GetType(Db)
+            If ChannelServices.GetChannel("tests-tcp") Is Nothing Then
+                ChannelServices.RegisterChannel(New TcpClientChannel("tests-tcp", New BinaryClientFormatterSinkProvider), False)
+            End If
+        End SyncLock
+        Return CType(Activator.GetObject(GetType(T), "tcp://127.0.0.1:28085/" & GetType(T).Name & ".rem"), T)
+    End Function
+
+    ''' <summary>Waits for what the service does in the background.</summary>
+    Public Function WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10) As Boolean
+        Dim until = Environment.TickCount + seconds * 1000
+        Do Until condition()
+            If Environment.TickCount > until Then Return False
+            Thread.Sleep(100)
+        Loop
+        Return True
     End Function
 
     ''' <summary>The event log's entries so far, as one text.</summary>

@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.Messaging
 Imports System.Reflection
 Imports System.Threading
@@ -48,14 +47,6 @@ Public Class SyncTests
         Call New MessageQueue("FormatName:DIRECT=OS:127.0.0.1\Private$\" & Queue).Send(m)
     End Sub
 
-    Friend Shared Function Eventually(condition As Func(Of Boolean)) As Boolean
-        Dim sw = Stopwatch.StartNew()
-        Do Until condition() OrElse sw.Elapsed.TotalSeconds > 20
-            Thread.Sleep(200)
-        Loop
-        Return condition()
-    End Function
-
     <Fact>
     Public Sub SyncRowsGoOutThroughMSQOutAndAreAppliedByMSQIn()
         Dim save As New RSDatasave1
@@ -78,7 +69,7 @@ Public Class SyncTests
         RunOutput()
 
         Assert.Equal(0, Db.Table("SELECT * FROM Attachments WHERE AttachmentId = 'gx11-a39' OR Ref = @p0 OR Folder = 'gx11 New'", cv).Rows.Count)
-        Assert.True(Eventually(Function() "Applied".Equals(Db.Scalar("SELECT FirstName FROM Contacts WHERE ContactId = 'gx11-c1'"))))
+        Assert.True(WaitFor(Function() "Applied".Equals(Db.Scalar("SELECT FirstName FROM Contacts WHERE ContactId = 'gx11-c1'")), 20))
         Assert.Equal("Sent", Db.Scalar("SELECT LastName FROM Contacts WHERE ContactId = 'gx11-c1'"))
         Assert.Equal("gx11 New", Db.Scalar("SELECT Owner FROM Companies WHERE CompanyId = 'gx11-co1'"))
         Assert.True(File.GetLastWriteTime(cv).Year > 2020)
@@ -106,7 +97,7 @@ Public Class SyncTests
         Arrive(MsgType.DeleteItem, "Companies", "gx11-co3")
         Arrive(MsgType.FullChangeUser, "gx11 Full", "gx11 Fuller")
 
-        Assert.True(Eventually(Function() "gx11 Fuller".Equals(Db.Scalar("SELECT Owner FROM Companies WHERE CompanyId = 'gx11-co2'"))))
+        Assert.True(WaitFor(Function() "gx11 Fuller".Equals(Db.Scalar("SELECT Owner FROM Companies WHERE CompanyId = 'gx11-co2'")), 20))
         Assert.False(File.Exists(folder & "gx11-del.txt"))
         Assert.True(File.Exists(folder & "Moved\gx11-move.txt"))
         Assert.Equal("gx11site", Db.Scalar("SELECT Id FROM Attachments WHERE AttachmentType = 38 AND Ref = 'Contacts' AND Folder = 'gx11-c3'"))
@@ -125,7 +116,7 @@ Public Class SyncTests
 
         Arrive(MsgType.DBUpdate, ds, "gx11server")
 
-        Assert.True(Eventually(Function() Db.Table("SELECT * FROM Attachments WHERE AttachmentType = 37 AND Id = 'gx11server' AND Ref = 'Contacts' AND Folder = 'gx11-c2'").Rows.Count = 1))
+        Assert.True(WaitFor(Function() Db.Table("SELECT * FROM Attachments WHERE AttachmentType = 37 AND Id = 'gx11server' AND Ref = 'Contacts' AND Folder = 'gx11-c2'").Rows.Count = 1, 20))
         Assert.Null(Db.Scalar("SELECT ContactId FROM Contacts WHERE ContactId = 'gx11-c2'"))
     End Sub
 End Class
