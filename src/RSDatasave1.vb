@@ -763,7 +763,7 @@ Public Class RSDatasave1
     Private Sub CreateSyncAttachment(attachtype As Integer, Id As String, Ref As String, Folder As String, Filename As String,
                                      ByVal text As String, ByVal connection As SqlConnection)
         Dim cn As SqlConnection = Nothing
-        Dim cmdStr As String = "Insert Into Attachments (AttachmentId, Id, Type, AttachmentType, Ref, Folder, DateAttached) Values (@attachmentId, @id,10, @attachmentType, @ref, @folder, @dateAttached) "
+        Dim cmdStr As String = "Insert Into Attachments (AttachmentId, Id, Type, AttachmentType, Ref, Folder, Filename, Text, DateAttached) Values (@attachmentId, @id,10, @attachmentType, @ref, @folder, @filename, @text, @dateAttached) "
         Try
             If connection Is Nothing Then
                 cn = New SqlConnection(RRdata.ConnectString)
@@ -778,6 +778,8 @@ Public Class RSDatasave1
             cmnd.Parameters.AddWithValue("@attachmentType", attachtype.ToString)
             cmnd.Parameters.AddWithValue("@ref", If(Ref, ""))
             cmnd.Parameters.AddWithValue("@folder", If(Folder, ""))
+            cmnd.Parameters.AddWithValue("@filename", If(Filename, ""))
+            cmnd.Parameters.AddWithValue("@text", If(text, ""))
             cmnd.Parameters.AddWithValue("@dateAttached", DateTime.Now.ToString("yyy-MM-ddTHH:mm:00"))
             cmnd.ExecuteNonQuery()
             cmnd.Dispose()

@@ -144,8 +144,8 @@ Public Class HousekeepingTests
     <Fact>
     Public Sub DailyTickPutsCandidatesOnAssignment()
         Db.Exec("INSERT INTO Settings (SettingsId, Id) VALUES ('gx8-s258', 258)")
-        For Each c In {("on", 1), ("ended", -7)}
-            Db.Exec("INSERT INTO Contacts (ContactId, Descriptor, ContactStatus) VALUES (@p0, 2, 'online')", "gx8-as-" & c.Item1)
+        For Each c In {("on", 1, "online"), ("dnu", 1, "Do Not Use"), ("ended", -7, "On Assignment")}
+            Db.Exec("INSERT INTO Contacts (ContactId, Descriptor, ContactStatus) VALUES (@p0, 2, @p1)", "gx8-as-" & c.Item1, c.Item3)
             Db.Exec("INSERT INTO Contracts2 (ContractId, OperativeId, StartDate, EndDate) VALUES (@p0, @p0, @p1, @p2)", "gx8-as-" & c.Item1, Date.Today.AddDays(-30), Date.Today.AddDays(c.Item2))
         Next
         Try
@@ -157,7 +157,9 @@ Public Class HousekeepingTests
 
         Assert.Equal("On Assignment", Status("gx8-as-on"))
         Assert.Equal(1, CInt(Db.Scalar("SELECT COUNT(*) FROM LogItems WHERE ItemId = 'gx8-as-on'")))
+        Assert.Equal("Do Not Use", Status("gx8-as-dnu"))
         Assert.Equal("online", Status("gx8-as-ended"))
+        Assert.Equal("Status changed to online: no assignment runs today.", Db.Scalar("SELECT Subject FROM LogItems WHERE ItemId = 'gx8-as-ended'"))
     End Sub
 
     <Fact>

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Saved and Boolean searches (J15), proximity and geocodes (J14), the geodata fill (J25).
+''' Saved and Boolean searches (J15), proximity and geocodes (J14), the geodata fill (J25), CV search and auto-skilling (J18).
 ''' </summary>
 <Collection("service")>
 Public Class SearchTests
@@ -16,11 +16,11 @@ Public Class SearchTests
         Return id
     End Function
 
-    ''' <summary>Search items as the client sends them: {Name, SearchType, SearchField, Operator, StringValue} each.</summary>
+    ''' <summary>Search items as the client sends them: {Name, SearchType, SearchField, Operator, StringValue (also the SearchString)} each.</summary>
     Friend Shared Function ItemRows(searchId As String, ParamArray rows()() As Object) As DataTable
         Dim dt = RRdata.dsSubSet.Tables("SearchItems").Clone()
         For i = 0 To rows.Length - 1
-            dt.Rows.Add(NewId(), searchId, rows(i)(0), rows(i)(1), rows(i)(2), i, "", rows(i)(4), rows(i)(3), If(rows(i).Length > 5, rows(i)(5), 1), False, If(rows(i).Length > 6, rows(i)(6), ""), False)
+            dt.Rows.Add(NewId(), searchId, rows(i)(0), rows(i)(1), rows(i)(2), i, rows(i)(4), rows(i)(4), rows(i)(3), If(rows(i).Length > 5, rows(i)(5), 1), False, If(rows(i).Length > 6, rows(i)(6), ""), False)
         Next
         Return dt
     End Function
@@ -131,7 +131,8 @@ Public Class SearchTests
         Db.Exec("INSERT INTO LogItems (LogItemId, ItemId, Type, Subject, LogDate) VALUES (@p0, @p1, 9, @p2, '2026-12-01')", NewId(), c, "Pc" & t)
         Db.Exec("INSERT INTO LogItems (LogItemId, ItemId, Type, Icon, Tag, LogDate) VALUES (@p0, @p1, 1, 14, 5, '2026-12-10 10:00')", NewId(), c)
         Call New RSDatasave1().MenusUpdated()
-        ' CVs is left out: it needs Windows Search (README).
+        Directory.CreateDirectory(RRdata.RSFolder & "CVSummaries\")
+        File.WriteAllText(RRdata.RSFolder & "CVSummaries\" & c & ".rtf", "Cv" & t)
         Dim cases = {New Object() {"a", "Properties", "JobTitle", "StartsWith", "W" & t},
                      New Object() {"a", "JobRelated", "NINumber", "Equals", "NI" & t},
                      New Object() {"a", "Properties", "Sector", "Equals", "Sec" & t},
@@ -148,6 +149,7 @@ Public Class SearchTests
                      New Object() {"a", "EmployedAt", "", "", "Em" & t},
                      New Object() {"a", "Compliance", "Pr" & t, "", "1"},
                      New Object() {"a", "PreferredCompany", "", "", "Pc" & t},
+                     New Object() {"a", "CVs", "", "", "Cv" & t},
                      New Object() {"a", "CallLogs", "", ">=", "2026-12-09", 5}}
         Dim missed = cases.Where(Function(cs) Ids(DBSearch("a", ItemRows(NewId(), cs)), c).Length <> 1).Select(Function(cs) CStr(cs(1)))
         Assert.Empty(missed)
@@ -215,5 +217,45 @@ Public Class SearchTests
         Assert.Equal({51.5, -0.1}, latLong("SELECT Latitude, Longitude FROM Contacts WHERE ContactId = @p0", contact))
         Assert.Equal({48.1, 11.6}, latLong("SELECT Latitude, Longitude FROM Companies WHERE CompanyId = @p0", company))
         Assert.Equal({0.0, 0.0}, latLong("SELECT Latitude, Longitude FROM Contacts WHERE ContactId = @p0", unknown))
+    End Sub
+
+    ''' <summary>
+    ''' Three candidates' CV summaries, each an AttachmentType 4 row: a's file (named by its id) names the word twice,
+    ''' b's (named otherwise) once, c's not at all.
+    ''' </summary>
+    Friend Shared Function CVSummaries(word As String) As String()
+        Dim folder = RRdata.RSFolder & "CVSummaries\"
+        Directory.CreateDirectory(folder)
+        Dim c = {Candidate("Welder"), Candidate("Welder"), Candidate("Welder")}
+        Dim files = {c(0) & ".rtf", "cv-" & c(1) & ".txt", c(2) & ".rtf"}
+        Dim texts = {"{\rtf1 " & word & " and " & word.ToLower() & " again}", "One " & word & ".", "{\rtf1 Forklift and crane}"}
+        For i = 0 To 2
+            File.WriteAllText(folder & files(i), texts(i))
+            Db.Exec("INSERT INTO Attachments (AttachmentId, Id, Type, AttachmentType, Filename) VALUES (@p0, @p1, 2, 4, @p2)", NewId(), c(i), files(i))
+        Next
+        Return c
+    End Function
+
+    <Fact>
+    Public Sub CVSearchContactsReturnsTheContactsWhoseCVsMatchWithTheirHits()
+        Dim word = "Weld" & NewId()
+        Dim c = CVSummaries(word)
+        Dim r = Remote(Of WDS1)().CVSearchContacts("CVSummaries", """" & word & """ OR Missing" & word)
+        Assert.Equal({c(0), c(1)}, Ids(r, c))
+        Assert.Equal({2, 1}, {CInt(r.Rows.Find(c(0))("HitCount")), CInt(r.Rows.Find(c(1))("HitCount"))})
+    End Sub
+
+    <Fact>
+    Public Sub AddCandidateSkillsGivesTheSkillToTheCandidatesWhoseCVsNameIt()
+        Dim word = "Weld" & NewId()
+        Dim c = CVSummaries(word)
+        Dim skill = NewId()
+        Db.Exec("INSERT INTO Skills (SkillId, Skill, SkillType) VALUES (@p0, @p1, 0)", skill, word)
+        Remote(Of RSDatasave1)().MenusUpdated()
+        Assert.Equal(1, Remote(Of RSDatasave1)().AddCandidateSkills("", New ArrayList From {word}))
+        Dim hits = Function(id As String) Db.Scalar("SELECT HitsCount FROM SkillInstances WHERE ObjectId = @p0 AND SkillId = @p1", id, skill)
+        Assert.Equal({2, 1}, {CInt(hits(c(0))), CInt(hits(c(1)))})
+        Assert.Null(hits(c(2)))
+        Assert.True(CBool(Db.Scalar("SELECT HasSkills FROM Contacts WHERE ContactId = @p0", c(0))))
     End Sub
 End Class

@@ -74,6 +74,17 @@ Public Class SyncTests
         Assert.Equal("gx11 New", Db.Scalar("SELECT Owner FROM Companies WHERE CompanyId = 'gx11-co1'"))
         Assert.True(File.GetLastWriteTime(cv).Year > 2020)
         Assert.Equal("cv of gx11", File.ReadAllText(cv))
+        ' The ST16 site's queue gets the change of user, which goes to every site, but not what was sent to gx11.
+        Dim other As New MessageQueue("FormatName:DIRECT=OS:127.0.0.1\Private$\gx11cmd")
+        Dim types As New List(Of Integer)
+        Do
+            Dim r = other.BeginReceive()
+            If Not r.AsyncWaitHandle.WaitOne(1000) Then Exit Do
+            types.Add(other.EndReceive(r).AppSpecific)
+        Loop
+        Assert.Contains(CInt(SyncCommand.ChangeUser), types)
+        Assert.DoesNotContain(CInt(SyncCommand.SendSync), types)
+        Assert.DoesNotContain(CInt(SyncCommand.SendFile), types)
     End Sub
 
     <Fact>
