@@ -34,18 +34,21 @@ Public Class AzureTableInput
             ' Get all records in a partition
             For Each _ent As ConsentRecord In table.ExecuteQuery(query)
                 qEntity = _ent
-                ' Add made consent to DB
-                UpdateGDPRStatus(qEntity.Name, qEntity.Id, qEntity.Consent)
-                ' load rows to list for deletion 
-                candidates.Add(_ent)
+                Try
+                    ' Add made consent to DB
+                    UpdateGDPRStatus(qEntity.Name, qEntity.Id, qEntity.Consent)
+                    ' load rows to list for deletion 
+                    candidates.Add(_ent)
+                Catch ex As Exception
+                    ' Already logged; the row stays in the table for the next run
+                End Try
             Next
 
             ' Is any rows to delete?
             If candidates.Count > 0 Then
                 ' Delete 
                 Dim op As TableOperation
-                ' UpdateGDPRStatus catches its own errors, so a row is deleted even when its
-                ' database update failed and was only logged. Each delete is a separate request,
+                ' Only rows whose database update succeeded are deleted. Each delete is a separate request,
                 ' and the first failure leaves the remaining rows for the next run.
                 For Each _cand As ConsentRecord In candidates
                     op = TableOperation.Delete(_cand)
@@ -62,8 +65,8 @@ Public Class AzureTableInput
 
     ''' <summary>
     ''' consent is compared case-insensitively. Any value other than accept, delete or unsubscribe
-    ''' returns without writing anything, but Run still deletes that row. A Nothing consent throws
-    ''' at ToLower and is logged.
+    ''' returns without writing anything, but Run still deletes that row. Errors, including a Nothing
+    ''' consent throwing at ToLower, are logged and rethrown, so Run keeps that row.
     ''' </summary>
     Private Sub UpdateGDPRStatus(ByVal name As String, ByVal Id As String, ByVal consent As String)
 
@@ -128,6 +131,7 @@ Public Class AzureTableInput
         Catch ex As Exception
 
             EventLog1.WriteEntry("GDPR status update error " & ex.ToString)
+            Throw
         End Try
     End Sub
 
@@ -167,6 +171,7 @@ Public Class AzureTableInput
         Catch ex As Exception
 
             EventLog1.WriteEntry("Unsubscribe update error " & ex.ToString)
+            Throw
         End Try
     End Sub
 
