@@ -57,6 +57,7 @@ Public Class ContactsImportDirect
                     Exit Sub
                 End If
                 Dim body, receiptHandle As String
+                Dim receiptHandles As New List(Of String)
                 While message IsNot Nothing
                     body = message.Messages.Item(0).Body
                     ' An empty body is logged and skipped without being deleted from the queue.
@@ -77,8 +78,8 @@ Public Class ContactsImportDirect
                         ProcessBankMessage(connection, body)
                     End If
                     ' Deletion happens whether or not processing succeeded, since the Process
-                    ' methods log their own errors, and before any row below is saved.
-                    queueReader.DeleteMessage(receiptHandle)
+                    ' methods log their own errors, but only once the rows below are saved.
+                    receiptHandles.Add(receiptHandle)
                     message = queueReader.ReadMessage
                 End While
 
@@ -103,6 +104,9 @@ Public Class ContactsImportDirect
                         sbd.Dispose()
                     End If
                 Next
+                For Each handle As String In receiptHandles
+                    queueReader.DeleteMessage(handle)
+                Next
                 connection.Close()
             End Using
         Catch ex As Exception
@@ -123,10 +127,10 @@ Public Class ContactsImportDirect
             ' A failed conversion drops the message; if only the candidate fails, the contact row
             ' is still saved.
             If newContact Is Nothing Then Exit Sub
-            dsData.Tables("Contacts").Rows.Add(newContact)
+            Dim buffered As Boolean = dsData.Tables("Contacts").Rows.Find(newContact(0)) IsNot Nothing
+            newContact = AddOrReplace(dsData.Tables("Contacts"), newContact)
             Dim newCandidate As DataRow = PopulateCandidateObj(dsData.Tables("Candidates"), contact)
-            If newCandidate Is Nothing Then Exit Sub
-            dsData.Tables("Candidates").Rows.Add(newCandidate)
+            If newCandidate IsNot Nothing Then newCandidate = AddOrReplace(dsData.Tables("Candidates"), newCandidate)
 
             Dim sqlCommand As New SqlCommand("", connection)
 
@@ -141,10 +145,14 @@ Public Class ContactsImportDirect
                 ' the adapter then issues UPDATE instead of INSERT.
                 newContact.AcceptChanges()
                 newContact.SetModified()
-                newCandidate.AcceptChanges()
-                newCandidate.SetModified()
+                If newCandidate IsNot Nothing Then
+                    newCandidate.AcceptChanges()
+                    newCandidate.SetModified()
+                End If
                 Exit Sub
             End If
+            ' A contact already buffered in this drain already has its hot list row and log.
+            If buffered Then Exit Sub
             Dim newHot As DataRow = dsData.Tables("HotLists").NewRow
             newHot(0) = GetStringKey()
             newHot("ObjectId") = contact.ContactId
@@ -254,7 +262,7 @@ Public Class ContactsImportDirect
             JsonConvert.PopulateObject(json, contract)
             Dim newContract As DataRow = PopulateContractObj(dsData.Tables("Contracts2"), contract)
             If newContract Is Nothing Then Exit Sub
-            dsData.Tables("Contracts2").Rows.Add(newContract)
+            newContract = AddOrReplace(dsData.Tables("Contracts2"), newContract)
 
             Dim sqlCommand As New SqlCommand("", connection)
 
@@ -315,7 +323,7 @@ Public Class ContactsImportDirect
             JsonConvert.PopulateObject(json, bankingItem)
             Dim newBank As DataRow = PopulateBankObj(dsData.Tables("BankDetails"), bankingItem)
             If newBank Is Nothing Then Exit Sub
-            dsData.Tables("BankDetails").Rows.Add(newBank)
+            newBank = AddOrReplace(dsData.Tables("BankDetails"), newBank)
 
             Dim sqlCommand As New SqlCommand("", connection)
 
@@ -356,6 +364,19 @@ Public Class ContactsImportDirect
 
             Return Nothing
         End Try
+    End Function
+
+    ''' <summary>
+    ''' A later message for a row already buffered in this drain overwrites that row.
+    ''' </summary>
+    Private Function AddOrReplace(ByVal table As DataTable, ByVal newRow As DataRow) As DataRow
+        Dim oldRow As DataRow = table.Rows.Find(newRow(0))
+        If oldRow Is Nothing Then
+            table.Rows.Add(newRow)
+            Return newRow
+        End If
+        oldRow.ItemArray = newRow.ItemArray
+        Return oldRow
     End Function
 
     ''' <summary>

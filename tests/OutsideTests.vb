@@ -40,14 +40,16 @@ Public Class OutsideTests
         Dim id = NewId("I")
         Dim url = NewQueue()
         Send(url, New ContactEx With {.ContactId = id, .Descriptor = 2, .Username = "Admin", .DisplayName = "Ian Import", .NINumber = "CD654321A", .DoB = #1990-05-06#, .RegDate = #2026-01-02#})
+        ' A second message for the same contact in one drain replaces the first.
+        Send(url, New ContactEx With {.ContactId = id, .Descriptor = 2, .Username = "Admin", .DisplayName = "Ian Later", .NINumber = "CD654321A", .DoB = #1990-05-06#, .RegDate = #2026-01-02#})
         Send(url, New BankingItem With {.BankDetailsId = id, .BankName = "Gx Bank"})
         Send(url, New ContractItem With {.ContractId = id, .OperativeId = id, .CompanyName = "Gx Ltd", .StartDate = #2026-12-01#, .EndDate = #2027-03-01#, .RegDate = #2026-01-02#})
 
         Tick(Service(40, url))
 
-        Assert.Equal("Ian Import", Db.Scalar("Select DisplayName From Contacts Where ContactId=@p0", id))
+        Assert.Equal("Ian Later", Db.Scalar("Select DisplayName From Contacts Where ContactId=@p0", id))
         Assert.Equal("CD654321A", Db.Scalar("Select NINumber From Candidates Where ContactId=@p0", id))
-        Assert.Equal("Temps", Db.Scalar("Select HotListName From HotLists Where ObjectId=@p0", id))
+        Assert.Equal("Temps", Db.Table("Select HotListName From HotLists Where ObjectId=@p0", id).Rows.Cast(Of DataRow).Single()(0))
         Assert.Equal("Created by import", Db.Scalar("Select Subject From LogItems Where ItemId=@p0", id))
         Assert.Equal("Gx Bank", Db.Scalar("Select BankName From BankDetails Where BankDetailsId=@p0", id))
         Assert.Equal("Gx Ltd", Db.Scalar("Select CompanyName From Contracts2 Where ContractId=@p0", id))
