@@ -51,8 +51,8 @@ Public Class CreateDatasets
     End Sub
 
     ''' <summary>
-    ''' Returns Nothing when no table names were read. After an error, it returns whatever schemas
-    ''' were filled before the failure.
+    ''' Returns Nothing when no table names were read. A table whose schema cannot be read is
+    ''' logged and skipped, and the remaining tables are still filled.
     ''' </summary>
     Public Function GetMainDataset() As DataSet
         Dim mDataset As New DataSet("Dataset1")
@@ -69,7 +69,11 @@ Public Class CreateDatasets
                     Dim daCLocation As New SqlDataAdapter(String.Format("SELECT * FROM {0}", dbtable), DBConnection)
                     ' The schema is loaded from the source under the table's own name. No rows are
                     ' read.
-                    daCLocation.FillSchema(mDataset, SchemaType.Source, dbtable)
+                    Try
+                        daCLocation.FillSchema(mDataset, SchemaType.Source, dbtable)
+                    Catch tableEx As Exception
+                        EventLog1.WriteEntry("GetMainDataset " & dbtable & " " & tableEx.ToString)
+                    End Try
                 Next
                 DBConnection.Close()
 
