@@ -19,6 +19,7 @@ Public Class CyfeUpdate
 
         Dim dta As New DataTable
         Dim dates As New List(Of Date)
+        Dim ids As New List(Of String)
         ' Get data from database
         Using dbConnection1 As New SqlConnection(connectionString)
             dbConnection1.Open()
@@ -38,7 +39,6 @@ Public Class CyfeUpdate
                     Return
                 End If
 
-                Dim dbcommand As New SqlCommand("", dbConnection1)
                 ' Get dates of leaving staff
                 For Each drow As DataRow In dta.Rows
                     ' Is this already sent to dashboard?
@@ -46,18 +46,14 @@ Public Class CyfeUpdate
                     If CBool(drow("SentToDashBoard")) = False Then
                         ' Add date to table
                         dates.Add(CDate(drow("EndDate")))
-                        ' Set flag for record
-                        dbcommand.CommandText = "Update Contracts2 Set SentToDashBoard = 'true' Where ContractId = @ContractId"
-                        dbcommand.Parameters.Clear()
-                        dbcommand.Parameters.AddWithValue("@ContractId", drow("ContractId").ToString)
-                        dbcommand.ExecuteNonQuery()
+                        ' Flag for record is set once its date is posted
+                        ids.Add(drow("ContractId").ToString)
                     End If
                 Next
-                dbcommand.Dispose()
 
             Catch ex As Exception
                 EventLog1.WriteEntry("Cyfe Data error " & ex.ToString)
-                ' Flags already written stay set, and the dates collected so far are not posted.
+                ' No flags are written here, and the dates collected so far are not posted.
                 Return
             End Try
             dbConnection1.Close()
@@ -68,7 +64,8 @@ Public Class CyfeUpdate
         ' Compose the dashboard string
         Dim sbuild As New Text.StringBuilder
         Try
-            For Each _dt As Date In dates
+            For i As Integer = 0 To dates.Count - 1
+                Dim _dt As Date = dates(i)
                 ' Clear stringbuilder
                 sbuild.Clear()
                 ' Each '!' becomes a quote, giving {"data":[{"Date":"yyyyMMdd","Leavers": "1"}]}
@@ -83,13 +80,21 @@ Public Class CyfeUpdate
                 request.AddParameter("application/json", strPayload, ParameterType.RequestBody)
                 Dim response As IRestResponse = client.Execute(request)
                 ' A post counts as successful only if the response body contains "data pushed", in
-                ' any case. The first failure stops the remaining dates, which are already
-                ' flagged.
+                ' any case. The first failure stops the remaining dates, which stay
+                ' unflagged.
                 If response.Content.ToLower.Contains("data pushed") = False Then
                     ' log error
                     EventLog1.WriteEntry("Cyfe error response " & response.Content)
                     Return
                 End If
+                ' Set flag for record
+                Using flagConnection As New SqlConnection(connectionString)
+                    flagConnection.Open()
+                    Using flagCommand As New SqlCommand("Update Contracts2 Set SentToDashBoard = 'true' Where ContractId = @ContractId", flagConnection)
+                        flagCommand.Parameters.AddWithValue("@ContractId", ids(i))
+                        flagCommand.ExecuteNonQuery()
+                    End Using
+                End Using
             Next
         Catch ex As Exception
             EventLog1.WriteEntry("Cyfe Update error " & ex.ToString)
