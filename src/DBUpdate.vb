@@ -83,7 +83,7 @@ Public Class DBUpdate
                         tablesAdded.Add(table.TableName)
                     Else
                         If col.DataType Is GetType(System.String) Then
-                            If col.MaxLength = Integer.MaxValue Then
+                            If col.MaxLength = Integer.MaxValue OrElse col.MaxLength = -1 Then
                                 ' Added columns are always nullable, so existing rows need no
                                 ' default value.
                                 sql = String.Format("Alter Table {0} Add {1} nvarchar(MAX) Null", table.TableName, col.ColumnName)

@@ -20,6 +20,7 @@ Public Class HousekeepingTests
         Dim existing = ds.Tables.Add("GxOld8")
         existing.Columns.Add("Note", GetType(String)).MaxLength = 80
         existing.Columns.Add("Added", GetType(Date))
+        existing.Columns.Add("Memo", GetType(String))
         Directory.CreateDirectory(RRdata.RSFolder & "DBUpdates\")
         Dim file = RRdata.RSFolder & "DBUpdates\update8.xsd"
         ds.WriteXmlSchema(file)
@@ -28,7 +29,7 @@ Public Class HousekeepingTests
 
         Assert.False(IO.File.Exists(file))
         Assert.Equal({"Code nvarchar 30", "Qty int "}, Columns("GxNew8"))
-        Assert.Equal({"Id nvarchar 30", "Note nvarchar 80", "Added datetime "}, Columns("GxOld8"))
+        Assert.Equal({"Id nvarchar 30", "Note nvarchar 80", "Added datetime ", "Memo nvarchar -1"}, Columns("GxOld8"))
     End Sub
 
     <Fact>
