@@ -25,7 +25,7 @@ Public Class DeleteAttachments
 
 
         Try
-            Using sqlconnection As New SqlConnection(RRdata.ConnectString)
+            Using sqlconnection As New SqlConnection(connectionString)
                 sqlconnection.Open()
                 Dim command As SqlCommand = New SqlCommand("", sqlconnection)
                 command.CommandText = sqlDeletes
