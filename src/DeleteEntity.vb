@@ -26,7 +26,7 @@ Public Class DeleteEntity
     Public Function PerformDeletes(ItemType As String, Id As String) As DeleteRecord
         Dim delRec As New DeleteRecord(Id)
 
-        Using sqlconnection As New SqlConnection(RRdata.ConnectString)
+        Using sqlconnection As New SqlConnection(connectionString)
             sqlconnection.Open()
             Dim command As SqlCommand = New SqlCommand("", sqlconnection)
             ' One @Id parameter serves every statement. A Nothing id binds as "".
@@ -121,7 +121,7 @@ Public Class DeleteEntity
         Dim sqlJournalInsert As String = "Insert Into Journal (EventId, EventDate, Event, Username, Text, EntityId, Name ) Values (@EventId,@EventDate,44,'Admin',@Text,@EntityId,@Name )"
         Try
 
-            Using sqlconnection As New SqlConnection(RRdata.ConnectString)
+            Using sqlconnection As New SqlConnection(connectionString)
                 sqlconnection.Open()
                 Dim command As SqlCommand = New SqlCommand("", sqlconnection)
                 command.Parameters.AddWithValue("@Id", If(delRec.Id, ""))
