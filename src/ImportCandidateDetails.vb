@@ -186,11 +186,9 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_5").Value, "PP-Previously")
 
-                ' And does not short-circuit, so info_5_desc1 is read even for a no answer. If
-                ' info_5 is present without info_5_desc1, this throws and the outer catch skips
-                ' every later step, including the comments, the status and the named list. The
-                ' same holds for each info_N_desc1 check below.
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_5_desc1").Value IsNot Nothing Then
+                ' AndAlso stops before info_5_desc1 is read for a no answer, and a missing
+                ' info_5_desc1 stores no text. The same holds for each info_N_desc1 check below.
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_5_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_5_desc1").Value)
                 End If
 
@@ -198,7 +196,7 @@ Public Class ImportCandidateDetails
                 ' anything else gives Not Used.
                 subSector = "Not Used"
 
-                If String.Equals(docx.Root.Element("profile").Element("info_5_desc1").Value.ToString.ToLower, "yes") Then
+                If docx.Root.Element("profile").Element("info_5_desc1") IsNot Nothing AndAlso String.Equals(docx.Root.Element("profile").Element("info_5_desc1").Value.ToString.ToLower, "yes") Then
 
                     subSector = "Used"
 
@@ -214,7 +212,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_6").Value, "WorkingNow")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_6_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_6_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_6_desc1").Value)
                 End If
 
@@ -226,7 +224,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_7").Value, "WorkAway")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_7_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_7_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_7_desc1").Value)
                 End If
 
@@ -242,7 +240,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_8").Value, "Qualified-QE")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_8_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_8_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_8_desc1").Value)
                 End If
 
@@ -258,7 +256,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_9").Value, "ProductionLine")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_9_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_9_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_9_desc1").Value)
                 End If
 
@@ -274,7 +272,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_10").Value, "TeamLeader")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_10_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_10_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_10_desc1").Value)
                 End If
 
@@ -290,7 +288,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_11").Value, "FLT")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_11_desc1").Value.ToString IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_11_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_11_desc1").Value)
                 End If
 
@@ -306,7 +304,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_12").Value, "HGV")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_12_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_12_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_12_desc1").Value)
                 End If
 
@@ -322,7 +320,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_13").Value, "QI-Previously")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_13_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_13_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_13_desc1").Value)
                 End If
 
@@ -337,7 +335,7 @@ Public Class ImportCandidateDetails
             If docx.Root.Element("profile").Element("info_14") IsNot Nothing Then
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_14").Value, "HSQuals")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_14_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_14_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_14_desc1").Value)
                 End If
 
@@ -355,7 +353,7 @@ Public Class ImportCandidateDetails
             If docx.Root.Element("profile").Element("info_15") IsNot Nothing Then
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_15").Value, "AgencyWork")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_15_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_15_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_15_desc1").Value)
                 End If
 
@@ -366,7 +364,7 @@ Public Class ImportCandidateDetails
             If docx.Root.Element("profile").Element("info_16") IsNot Nothing Then
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_16").Value, "AutoPlantExp")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_16_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_16_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_16_desc1").Value)
                 End If
 
@@ -417,7 +415,7 @@ Public Class ImportCandidateDetails
             If docx.Root.Element("profile").Element("info_23") IsNot Nothing Then
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_23").Value, "Healthy")
 
-                If String.Equals(docx.Root.Element("profile").Element("info_23").Value.ToString.ToLower, "no") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_23").Value.ToString.ToLower, "yes") Then
                     AddKeySkill(cand, "Healthy")
                 End If
 
@@ -484,7 +482,7 @@ Public Class ImportCandidateDetails
             If docx.Root.Element("profile").Element("info_24") IsNot Nothing Then
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_24").Value, "NoGoSites")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_24_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_24_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_24_desc1").Value)
                 End If
 
@@ -496,7 +494,7 @@ Public Class ImportCandidateDetails
 
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_25").Value, "PPE")
 
-                If profileItemInstance IsNot Nothing And docx.Root.Element("profile").Element("info_25_desc1").Value IsNot Nothing Then
+                If profileItemInstance IsNot Nothing AndAlso docx.Root.Element("profile").Element("info_25_desc1") IsNot Nothing Then
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_25_desc1").Value)
                 End If
 
@@ -591,9 +589,9 @@ Public Class ImportCandidateDetails
             End Try
 
             qsId = "Set Status"
-            ' This replaces the status set from info_1. If the tests gave no recognised word, or
-            ' the test block threw first, ContactStatus is set to an empty string.
-            UpdateCandidateRecord(cand.ContactId, "ContactStatus", status)
+            ' This replaces the status set from info_1 only when the tests gave a recognised word;
+            ' otherwise the status from info_1 is kept.
+            If Not String.IsNullOrEmpty(status) Then UpdateCandidateRecord(cand.ContactId, "ContactStatus", status)
 
             ''''Add to named list
             qsId = "To named list"
