@@ -168,7 +168,8 @@ Public Class Invoicing
             Using cn As New SqlConnection(RRdata.ConnectString)
                 cn.Open()
                 Dim cmd As New SqlCommand("", cn)
-                cmd.CommandText = "SELECT NextInvoiceNo FROM Offices WHERE OfficeId = @OfficeId"
+                cmd.Transaction = cn.BeginTransaction()
+                cmd.CommandText = "SELECT NextInvoiceNo FROM Offices WITH (UPDLOCK, HOLDLOCK) WHERE OfficeId = @OfficeId"
                 cmd.Parameters.AddWithValue("@OfficeId", officeId)
                 nextInvoiceNo = CInt(cmd.ExecuteScalar)
                 'increment Next invoiceno field
@@ -176,6 +177,7 @@ Public Class Invoicing
                     cmd.CommandText = String.Format("UPDATE Offices SET NextInvoiceNo = {0} WHERE OfficeId = @OfficeId", nextInvoiceNo + 1)
                     cmd.ExecuteNonQuery()
                 End If
+                cmd.Transaction.Commit()
                 cmd.Dispose()
                 cn.Close()
                 Return nextInvoiceNo
