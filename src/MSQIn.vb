@@ -37,13 +37,13 @@ Public Class MSQIn
             AddHandler myQueue.ReceiveCompleted, AddressOf ReceiveCompleted
             myQueue.BeginReceive()
         Catch exMsgQueue As Messaging.MessageQueueException
-            RemoveHandler myQueue.ReceiveCompleted, AddressOf ReceiveCompleted
+            If myQueue IsNot Nothing Then RemoveHandler myQueue.ReceiveCompleted, AddressOf ReceiveCompleted
             GarteLix.RRdata.EventLog1.WriteEntry("MsgIn/SetQ error: " & exMsgQueue.Message)
             RaiseEvent MessagingInputError()
             Return False
 
         Catch ex As Exception
-            RemoveHandler myQueue.ReceiveCompleted, AddressOf ReceiveCompleted
+            If myQueue IsNot Nothing Then RemoveHandler myQueue.ReceiveCompleted, AddressOf ReceiveCompleted
             GarteLix.RRdata.EventLog1.WriteEntry("MsgIn/SetQ error: " & ex.ToString)
             Return False
         End Try
@@ -58,7 +58,7 @@ Public Class MSQIn
                 With perfc
                     .CategoryName = "MSMQ Queue"
                     .CounterName = "Messages in Queue"
-                    .InstanceName = String.Format("{0}\\{1}", Environment.MachineName, RRData.inputQueue)
+                    .InstanceName = String.Format("{0}\private$\{1}", Environment.MachineName, RRData.inputQueue)
                     .MachineName = Environment.MachineName
                 End With
                 Dim firstSample As CounterSample = perfc.NextSample()
@@ -70,6 +70,8 @@ Public Class MSQIn
                 End If
             Catch ex As Exception
                 RRData.EventLog1.WriteEntry("CheckQueueLength error: " & ex.ToString)
+            Finally
+                perfc.Dispose()
             End Try
         End If
     End Sub
@@ -348,14 +350,14 @@ Public Class MSQIn
             SchemaTable.Columns.Add(dc)
 
             Dim drChangeUser() As DataRow
-            drChangeUser = RRData.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", FromUser))
+            drChangeUser = RRData.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", If(FromUser, "").Replace("'", "''")))
             If drChangeUser.Length = 0 Then
                 RRData.EventLog1.WriteEntry("Error in change user - existing user not found in Users table")
                 Exit Sub
             End If
             Dim fromUserId As String = drChangeUser(0)(0).ToString
 
-            drChangeUser = RRData.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", ToUser))
+            drChangeUser = RRData.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", If(ToUser, "").Replace("'", "''")))
             If drChangeUser.Length = 0 Then
                 RRData.EventLog1.WriteEntry("Error in change user - new user not found in Users table")
                 Exit Sub
@@ -412,6 +414,7 @@ Public Class MSQIn
                 Dim UserId As String = cmd.ExecuteScalar
                 If String.IsNullOrEmpty(UserId) Then
                     RRData.EventLog1.WriteEntry("ChangeUser - Target user name not in Users table - " & ToUser)
+                    Exit Sub
                 End If
                 cmd.Parameters.AddWithValue("@UserId", If(UserId, ""))
                 cmd.Parameters.AddWithValue("@ToUser", ToUser)
