@@ -146,9 +146,9 @@ Public Class MSQOut
                         blnDone = FullChangeUserMessage(attachDR)
                 End Select
                 ' Column 0 is taken as the AttachmentId. A row is deleted whenever its handler
-                ' returns True, and most handlers return True even after logging a send error.
-                ' Only SendFile with a missing or unreadable file, and SendDatasetMessage on an
-                ' exception, return False, so only those rows stay for the next cycle.
+                ' returns True. Handlers return False when a queue send fails, SendFile also for a
+                ' missing or unreadable file, and SendDatasetMessage on any exception, so those rows
+                ' stay for the next cycle.
                 If blnDone Then msgAttachments.Add(attachDR(0))
 
             Next
@@ -167,15 +167,20 @@ Public Class MSQOut
                 End Using
             End If
 
-            ' syncPoint is released only after the completed rows have been deleted.
+            ' On the normal path, syncPoint is released only after the completed rows have been deleted.
             RRdata.syncPoint = 0
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
+            RRdata.syncPoint = 0
         Finally
             ' The interval is read again on every run, so a change to setting 37 takes effect from
             ' the next cycle. This Finally block also runs after the early Exit Sub paths.
-            Timer1.Interval = MSGInterval() * 60 * 1000
+            Try
+                Timer1.Interval = MSGInterval() * 60 * 1000
+            Catch ex2 As Exception
+                RRdata.EventLog1.WriteEntry(ex2.ToString)
+            End Try
             Timer1.Start()
         End Try
 
@@ -212,13 +217,13 @@ Public Class MSQOut
                 End If
             Next
             ds.Dispose()
-            ' The file is deleted only after every send succeeded. An exception skips this delete,
-            ' but the row is still reported as done.
+            ' The file is deleted only after every send succeeded. A failed send skips this delete
+            ' and keeps the row. Any other exception also skips it, but the row is reported as done.
             File.Delete(dr("Ref").ToString)
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
-            Return True
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -266,7 +271,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString & " " & dr("Ref").ToString)
-            Return True
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -294,6 +299,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -318,6 +324,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -341,6 +348,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -365,6 +373,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -394,6 +403,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -499,6 +509,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -522,6 +533,7 @@ Public Class MSQOut
 
         Catch msex As MessageQueueException
             RRdata.EventLog1.WriteEntry(msex.ToString)
+            Return False
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry(ex.ToString)
@@ -594,7 +606,7 @@ Public Class MSQOut
             counter.CategoryName = "MSMQ Queue"
             counter.CounterName = "Messages in Queue"
             ' Only the queue named in outputQueue is measured.
-            counter.InstanceName = String.Format("{0}\\{1}", Environment.MachineName, outputQueue)
+            counter.InstanceName = String.Format("{0}\private$\{1}", Environment.MachineName, outputQueue)
             counter.MachineName = Environment.MachineName
 
             sample1 = counter.NextSample()
@@ -610,6 +622,8 @@ Public Class MSQOut
             End If
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry("CheckQueueLength error: " & ex.ToString)
+        Finally
+            counter.Dispose()
         End Try
 
     End Sub
