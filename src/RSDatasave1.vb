@@ -14,6 +14,12 @@ Public Class RSDatasave1
         End If
     End Function
 
+    Private Shared Function QuoteName(name As String) As String
+        Using qb As New SqlCommandBuilder()
+            Return qb.QuoteIdentifier(If(name, ""))
+        End Using
+    End Function
+
     Public Function BackupDatabase() As Boolean
         Dim cmdBackup As SqlCommand = Nothing
         Dim ddr As String = Nothing
@@ -53,7 +59,7 @@ Public Class RSDatasave1
                 End Using
             End If
         Catch ex As Exception
-            RRdata.EventLog1.WriteEntry("Backup Data - error creating logical backup device " + cmdBackup.CommandText)
+            RRdata.EventLog1.WriteEntry("Backup Data - error creating logical backup device " + If(cmdBackup IsNot Nothing, cmdBackup.CommandText, ex.Message))
             RRdata.dbBackedUp = True    'Continue uploading other data from XML file
             Return False
         End Try
@@ -160,7 +166,7 @@ Public Class RSDatasave1
                     If dt.Rows.Count = 0 Then Continue For
 
                     table = dt.TableName
-                    Dim dap As New SqlDataAdapter(String.Format("SELECT * FROM {0}", table), cnup)
+                    Dim dap As New SqlDataAdapter(String.Format("SELECT * FROM {0}", QuoteName(table)), cnup)
 
                     Dim bld As New SqlCommandBuilder(dap)
                     bld.ConflictOption = ConflictOption.OverwriteChanges
@@ -277,7 +283,7 @@ Public Class RSDatasave1
                     If dt.Rows.Count = 0 Then Continue For
 
                     Dim table As String = dt.TableName
-                    Dim dap As New SqlDataAdapter(String.Format("SELECT * FROM {0}", table), cnup)
+                    Dim dap As New SqlDataAdapter(String.Format("SELECT * FROM {0}", QuoteName(table)), cnup)
                     dap.ContinueUpdateOnError = True
 
                     Dim bld As New SqlCommandBuilder(dap) With {.SetAllValues = False}
@@ -303,6 +309,7 @@ Public Class RSDatasave1
                             End If
                         Next
                     Next
+                    Return "Save to database error"
                 End If
 
                 cnup.Close()
@@ -315,7 +322,8 @@ Public Class RSDatasave1
     End Function
 
     Public Function SaveData(ds As DataSet, loadTime As DateTime) As DataTable
-        SaveData(ds)
+        Dim result As String = SaveData(ds)
+        If result <> "OK" Then Return CreateErrorTable("", Nothing, result)
         Return Nothing
     End Function
 
@@ -327,7 +335,7 @@ Public Class RSDatasave1
 
                 Dim cmd As SqlCommand = cn.CreateCommand
 
-                cmd.CommandText = String.Format("Select Lastupdate From {0} Where {1}=@key", table, keyfield)
+                cmd.CommandText = String.Format("Select Lastupdate From {0} Where {1}=@key", QuoteName(table), QuoteName(keyfield))
                 cmd.Parameters.AddWithValue("@key", If(key, ""))
                 Dim lastUp As Object = cmd.ExecuteScalar()
 
@@ -441,6 +449,7 @@ Public Class RSDatasave1
                 Dim userId As String = ConvertFromDBVal(Of String)(cmd.ExecuteScalar)
                 If String.IsNullOrEmpty(userId) Then
                     RRdata.EventLog1.WriteEntry("ChangeUser - Target user name not in Users table - " + ToUser)
+                    Return "Error in change user - new user not found in Users table"
                 End If
 
                 cmd.Parameters.AddWithValue("@userId", If(userId, ""))
@@ -495,14 +504,14 @@ Public Class RSDatasave1
             col1.ColumnName = "Column_Name"
             dt.Columns.Add(col1)
 
-            Dim das As DataRow() = RRdata.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", FromUser))
+            Dim das As DataRow() = RRdata.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", If(FromUser, "").Replace("'", "''")))
             If das.Length = 0 Then
                 Return "Error in change user - existing user not found in Users table"
             Else
                 userId = das(0)(0).ToString
             End If
 
-            das = RRdata.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", ToUser))
+            das = RRdata.dsClientData.Tables("Users").Select(String.Format("UserName = '{0}'", If(ToUser, "").Replace("'", "''")))
             If das.Length = 0 Then
                 Return "Error in change user - new user not found in Users table"
             Else
@@ -573,11 +582,13 @@ Public Class RSDatasave1
                 cn.Open()
                 Dim cmd As SqlCommand = New SqlCommand("", cn)
                 cmd.Parameters.AddWithValue("@id", If(Id, ""))
-                cmd.CommandText = String.Format("SELECT {0} FROM {1} WHERE {2} = @id", Col, Table, keyfield)
+                cmd.Transaction = cn.BeginTransaction()
+                cmd.CommandText = String.Format("SELECT {0} FROM {1} WITH (UPDLOCK, HOLDLOCK) WHERE {2} = @id", QuoteName(Col), Table, keyfield)
                 value = CInt(cmd.ExecuteScalar() + 1)
 
-                cmd.CommandText = String.Format("UPDATE {0} SET {1} = {2} WHERE {3} = @id", Table, Col, value, keyfield)
+                cmd.CommandText = String.Format("UPDATE {0} SET {1} = {2} WHERE {3} = @id", Table, QuoteName(Col), value, keyfield)
                 cmd.ExecuteNonQuery()
+                cmd.Transaction.Commit()
                 cmd.Dispose()
                 cn.Close()
             End Using
@@ -696,10 +707,14 @@ Public Class RSDatasave1
                 Return -2
             End If
 
-            Dim rs As New ReSkill2()
+            Dim count As Integer
+            Try
+                Dim rs As New ReSkill2()
 
-            Dim count As Integer = rs.ReSkill()
-            RRdata.autoSkillInProgress = False
+                count = rs.ReSkill()
+            Finally
+                RRdata.autoSkillInProgress = False
+            End Try
             Return count
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry("ReSkillCandidates " + ex.ToString())
@@ -725,10 +740,14 @@ Public Class RSDatasave1
                 Return -2
             End If
 
-            Dim rs As New ReSkill2()
+            Dim count As Integer
+            Try
+                Dim rs As New ReSkill2()
 
-            Dim count As Integer = rs.ReSkill(skills)
-            RRdata.autoSkillInProgress = False
+                count = rs.ReSkill(skills)
+            Finally
+                RRdata.autoSkillInProgress = False
+            End Try
             Return count
 
         Catch ex As Exception
@@ -745,7 +764,7 @@ Public Class RSDatasave1
                 cn.Open()
 
                 Dim cmnd As New SqlCommand("", cn)
-                cmnd.CommandText = String.Format("Update {0} SET {1} = @value WHERE {2} = @id ", Params("Table"), Params("Column"), Params("KeyColumn"))
+                cmnd.CommandText = String.Format("Update {0} SET {1} = @value WHERE {2} = @id ", QuoteName(CStr(Params("Table"))), QuoteName(CStr(Params("Column"))), QuoteName(CStr(Params("KeyColumn"))))
                 cmnd.Parameters.AddWithValue("@value", If(Params("Value"), ""))
                 cmnd.Parameters.AddWithValue("@id", If(Params("Id"), ""))
 
@@ -850,6 +869,9 @@ Public Class RSDatasave1
             If FileName = "" Then
                 Return ""
             End If
+            For Each sPart As String In FileName.Split("\"c, "/"c)
+                If sPart.Trim() = ".." Then Return ""
+            Next
             Dim folder As String = System.IO.Path.GetDirectoryName(FileName)
             Dim loc As Integer = folder.ToLower.IndexOf("cvdata")
             If loc >= 0 Then Return RRdata.RSFolder + FileName.Substring(loc)

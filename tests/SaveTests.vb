@@ -32,6 +32,12 @@ Public Class SaveTests
         Dim co = Db.Table("SELECT CompanyId, CompanyName FROM Companies WHERE CompanyId LIKE @p0 ORDER BY CompanyId", k & "%")
         Assert.Equal({k & "k1", k & "k3"}, co.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString))
         Assert.Equal("New Co", co.Rows(0)("CompanyName"))
+
+        ' A row that was deleted meanwhile cannot be updated, and the save says so.
+        ds.AcceptChanges()
+        Db.Exec("DELETE FROM Companies WHERE CompanyId = @p0", k & "k1")
+        ds.Tables("Companies").Rows.Find(k & "k1")("CompanyName") = "Newer Co"
+        Assert.Equal("Save to database error", Remote(Of RSDatasave1)().SaveData(ds))
     End Sub
 
     <Fact>
@@ -93,6 +99,8 @@ Public Class SaveTests
         Db.Exec("INSERT INTO Contacts (ContactId, UserName) VALUES (@p0, @p1)", k, k & "from")
         Db.Exec("INSERT INTO Vacancies (JobNumber, UserName, RegDate) VALUES (@p0, @p1, @p2)", k, k & "from", Date.Now)
         Db.Exec("INSERT INTO Companies (CompanyId, Owner) VALUES (@p0, @p1)", k, k & "from")
+        Assert.Equal("Error in change user - new user not found in Users table", Remote(Of RSDatasave1)().ChangeUser(k & "from", k & "nobody"))
+        Assert.Equal(k & "from", Db.Scalar("SELECT UserName FROM Contacts WHERE ContactId = @p0", k))
         RRdata.sendViaMSMQ = True
         Try
             Assert.Equal("Basic User transfer successful", Remote(Of RSDatasave1)().ChangeUser(k & "from", k & "to"))

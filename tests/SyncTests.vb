@@ -61,6 +61,7 @@ Public Class SyncTests
         File.WriteAllText(cv, "cv of gx11")
         File.SetLastWriteTime(cv, New Date(2020, 1, 1))
         Assert.True(save.SendFile("gx11", "C:\RS\CVData\gx11-cv.txt"))
+        Db.Exec("INSERT INTO Users (UserId, UserName) VALUES ('gx11-u0', 'gx11 New')")
         save.ChangeUser("gx11 Old", "gx11 New")
         Db.Exec("INSERT INTO Companies (CompanyId, Owner) VALUES ('gx11-co1', 'gx11 Old')")
         Db.Exec("INSERT INTO Attachments (AttachmentId, Id, Type, AttachmentType, Ref, Folder, Filename, Text) VALUES ('gx11-a39', '', 10, 39, @p0, '', @p1, '')",
