@@ -32,6 +32,8 @@ Public Class RSFileWatcher
 
             AddHandler RSWatcher.Deleted, AddressOf OnDeleted
 
+            AddHandler RSWatcher.Renamed, AddressOf OnRenamed
+
             ' Save all CVs watching
             RSWatcher1 = New IO.FileSystemWatcher()
 
@@ -48,6 +50,8 @@ Public Class RSFileWatcher
             AddHandler RSWatcher1.Created, AddressOf OnCreated
 
             AddHandler RSWatcher1.Deleted, AddressOf OnDeleted
+
+            AddHandler RSWatcher1.Renamed, AddressOf OnRenamed
 
             ' A failure anywhere in setup is only logged, and any watcher not yet enabled stays
             ' off.
@@ -139,6 +143,12 @@ Public Class RSFileWatcher
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry("RSFileWatcher OnDeleted error " & ex.ToString)
         End Try
+    End Sub
+
+    ' A rename is handled as removal of the old name followed by addition of the new one.
+    Private Sub OnRenamed(ByVal source As Object, ByVal e As IO.RenamedEventArgs)
+        OnDeleted(source, New IO.FileSystemEventArgs(IO.WatcherChangeTypes.Deleted, IO.Path.GetDirectoryName(e.OldFullPath), IO.Path.GetFileName(e.OldFullPath)))
+        OnCreated(source, e)
     End Sub
 
 End Class
