@@ -47,6 +47,7 @@ Public Class RSFiles1
             sText.Dispose()
             Return fileAsText
         Catch ex As Exception
+            RRdata.EventLog1.WriteEntry("GetFileAsString error " & ex.ToString)
             If sText IsNot Nothing Then
                 sText.Close()
                 sText.Dispose()
@@ -69,10 +70,13 @@ Public Class RSFiles1
             Else
                 objStreamWriter = File.CreateText(sActual_Filename)
             End If
-            objStreamWriter.Write(sText)
-            objStreamWriter.Flush()
-            objStreamWriter.Close()
-            objStreamWriter.Dispose()
+            Try
+                objStreamWriter.Write(sText)
+                objStreamWriter.Flush()
+            Finally
+                objStreamWriter.Close()
+                objStreamWriter.Dispose()
+            End Try
             If RRdata.sendViaMSMQ Then
                 CreateSyncAttachment(33, "", sActual_Filename, "", "", "")
             End If
@@ -185,6 +189,9 @@ Public Class RSFiles1
     Private Function GetFileName(ByVal FileName As String) As String
         Try
             If FileName = "" Then Return ""
+            For Each sPart As String In FileName.Split("\"c, "/"c)
+                If sPart.Trim() = ".." Then Return ""
+            Next
             Dim foldername As String = Path.GetDirectoryName(FileName)
 
 
