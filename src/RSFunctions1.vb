@@ -458,6 +458,7 @@ Public Class RSFunctions1
             End Using
         Catch ex As Exception
 
+            EventLog1.WriteEntry("GetContact " & ex.ToString)
         End Try
         Return ds.Tables("Contacts")
     End Function
@@ -952,6 +953,9 @@ Public Class RSFunctions1
         Dim command As New SqlCommand
         Try
             Dim primaryKey As String = dsDatabase.Tables(TableName).Columns(0).ColumnName
+            If Not dsDatabase.Tables(TableName).Columns.Contains(Col) Then
+                Return iValue
+            End If
             Using connection = New SqlClient.SqlConnection(ConnectString)
                 connection.Open()
                 command = New SqlClient.SqlCommand("", connection)
@@ -976,6 +980,9 @@ Public Class RSFunctions1
         Dim iValue As Date
         Try
             Dim primaryKey As String = dsDatabase.Tables(TableName).Columns(0).ColumnName
+            If Not dsDatabase.Tables(TableName).Columns.Contains(Col) Then
+                Return iValue
+            End If
             Using connection = New SqlClient.SqlConnection(ConnectString)
                 connection.Open()
                 Dim command As New SqlClient.SqlCommand("", connection)
