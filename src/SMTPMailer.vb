@@ -84,7 +84,11 @@ Public Class SMTPMailer
             message.To.Add(EmailAddress)
 
             message.From = New MailAddress(EmailAddress, Name)
-            AddHandler SmtpClient.SendCompleted, New SendCompletedEventHandler(AddressOf OnSendCompleted)
+            Dim client = New SmtpClient(SmtpClient.Host, SmtpClient.Port)
+            client.DeliveryMethod = SmtpClient.DeliveryMethod
+            client.UseDefaultCredentials = False
+            client.Credentials = SmtpClient.Credentials
+            AddHandler client.SendCompleted, New SendCompletedEventHandler(AddressOf OnSendCompleted)
 
             message.IsBodyHtml = False
             message.SubjectEncoding = System.Text.Encoding.UTF8
@@ -94,7 +98,7 @@ Public Class SMTPMailer
 
             message.Body = msg
 
-            SmtpClient.SendAsync(message, "MSQ")
+            client.SendAsync(message, message)
 
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry("SMTPMailer error: " & ex.ToString)
@@ -103,7 +107,13 @@ Public Class SMTPMailer
     End Sub
 
     Private Sub OnSendCompleted(ByVal sender As Object, ByVal e As AsyncCompletedEventArgs)
-        RemoveHandler SmtpClient.SendCompleted, New SendCompletedEventHandler(AddressOf OnSendCompleted)
+        Dim client = DirectCast(sender, SmtpClient)
+        RemoveHandler client.SendCompleted, New SendCompletedEventHandler(AddressOf OnSendCompleted)
+        If e.Error IsNot Nothing Then
+            RRdata.EventLog1.WriteEntry("SMTPMailer error: " & e.Error.ToString)
+        End If
+        DirectCast(e.UserState, MailMessage).Dispose()
+        client.Dispose()
     End Sub
 
 End Class
