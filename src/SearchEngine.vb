@@ -161,10 +161,10 @@ Public Class SearchEngine
                     ' A ")" with no matching "(" makes the whole string invalid.
                     Return Nothing
 
-                ElseIf token = "AND" Or token = "OR" Or token = "NOT" Then
+                ElseIf token.ToUpper = "AND" Or token.ToUpper = "OR" Or token.ToUpper = "NOT" Then
 
-                    ' Only upper-case AND, OR and NOT count as operators here; anything else is
-                    ' queued as a term.
+                    ' AND, OR and NOT count as operators in any case, as in DoSearch; anything
+                    ' else is queued as a term.
                     If Stack.Count > 0 Then
 
                         ' At most one operator is popped, since with equal precedence no two
@@ -177,7 +177,7 @@ Public Class SearchEngine
 
                     End If
 
-                    Stack.Push(token)
+                    Stack.Push(token.ToUpper)
 
                 Else
 

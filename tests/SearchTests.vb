@@ -52,6 +52,7 @@ Public Class SearchTests
         Dim items As DataTable = Nothing
         Dim c = ThreeCandidates(items)
         Assert.Equal({c(0)}, Ids(DBSearch("a AND b", items), c))
+        Assert.Equal({c(0)}, Ids(DBSearch("a and b", items), c))
         Assert.Equal(c, Ids(DBSearch("a OR b", items), c))
         Assert.Equal({c(1)}, Ids(DBSearch("a NOT b", items), c))
     End Sub
