@@ -69,8 +69,18 @@ Public Class Service1
             'This is used to separate the Config data for a number of instances
             Try
                 Dim appReader As New AppSettingsReader
-                Dim durationSecs As Integer = appReader.GetValue("WaitOnStartup", GetType(String)).Trim
+                Dim durationSecs As Integer = 30
+                Try
+                    durationSecs = appReader.GetValue("WaitOnStartup", GetType(String)).Trim
+                Catch ex As Exception
+                    RRdata.EventLog1.WriteEntry("WaitOnStartup setting not read, 30 seconds assumed " & ex.ToString)
+                End Try
                 If durationSecs < 0 Or durationSecs > 60 Then durationSecs = 30
+                Try
+                    RequestAdditionalTime((durationSecs + 30) * 1000)
+                Catch ex As NotImplementedException
+                    'Mono's service host grants no extra start time
+                End Try
                 Thread.Sleep(durationSecs * 1000)
 
                 Dim processId As Integer = Process.GetCurrentProcess().Id
@@ -240,7 +250,7 @@ Public Class Service1
 
     Private Sub OnUnHandledException(ByVal sender As Object, ByVal e As UnhandledExceptionEventArgs)
 
-        RRdata.EventLog1.WriteEntry("Unhandled Exception " & e.ToString)
+        RRdata.EventLog1.WriteEntry("Unhandled Exception " & e.ExceptionObject.ToString)
     End Sub
 
     Private Sub SetRemoting()
@@ -522,9 +532,8 @@ Public Class Service1
     ''' <param name="sender"></param>
     ''' <param name="e"></param>
     Private Sub Timer2_Elapsed(ByVal sender As Object, ByVal e As System.Timers.ElapsedEventArgs) Handles Timer2.Elapsed
+        If Interlocked.CompareExchange(RRdata.syncTimer2, 1, 0) = 1 Then Exit Sub
         Try
-
-            If Interlocked.CompareExchange(RRdata.syncTimer2, 1, 0) = 1 Then Exit Sub
 
             If RRdata.dayNumber <> Date.Now.DayOfYear Then
 
@@ -1863,7 +1872,7 @@ Public Class Service1
                         cmd.ExecuteNonQuery()
 
                         'Code to find a relationship between username and userid
-                        Dim udr() As DataRow = RRdata.dsClientData.Tables("Users").Select((String.Format("Email Like '%{0}%'", dr("KeySkills").ToString)))
+                        Dim udr() As DataRow = RRdata.dsClientData.Tables("Users").Select((String.Format("Email Like '%{0}%'", dr("KeySkills").ToString.Replace("'", "''"))))
 
                         If udr.Length = 0 Then
                             uid = "Unknown"
@@ -2232,12 +2241,13 @@ Public Class Service1
             sr.Dispose()
             Return rtf
         Catch ex As Exception
+            RRdata.EventLog1.WriteEntry("GetFileAsString " & FileRef & " " & ex.ToString)
             If sr IsNot Nothing Then
                 sr.Close()
                 sr.Dispose()
             End If
         End Try
-        Return Nothing
+        Return ""
     End Function
 
     Private Sub StripNonValidCharacters(ByRef text As Text.StringBuilder)
@@ -2364,7 +2374,7 @@ Public Class Service1
                 checkConnection.Close()
 
                 Dim syz As Object = JsonConvert.SerializeObject(summaryList, Newtonsoft.Json.Formatting.None)
-                xmlStr = Text.Encoding.ASCII.GetBytes(syz)
+                xmlStr = Text.Encoding.UTF8.GetBytes(syz)
 
                 Dim ftpRS As FtpWebRequest = CType(WebRequest.Create("ftp://" & rowDetails("ConnectionString").ToString & "/" & rowDetails("Description").ToString), FtpWebRequest)
                 ftpRS.Credentials = New NetworkCredential(rowDetails("LogonName").ToString.Trim, rowDetails("Password").ToString.Trim)
@@ -2808,7 +2818,7 @@ Public Class Service1
     Private Sub CopyTemplates()
 
         Try
-            If Directory.Exists(RRdata.RSFolder & "Templates") Then Exit Sub
+            If Directory.Exists(RRdata.RSFolder & "Templates\Letters") AndAlso Directory.GetFiles(RRdata.RSFolder & "Templates\Letters", "*.doc").Length > 0 Then Exit Sub
             If Not Directory.Exists(RRdata.programFiles & "\EVRORO\JalbeDex2\Templates") Then Exit Sub
 
             Directory.CreateDirectory(RRdata.RSFolder & "Templates")
