@@ -31,10 +31,10 @@ Public Class SetNotWorkedStatus
             ' to both queries as @initDate.
             initDate = dayze.ToString("yyyy-MM-ddT00:00:00")
 
-            ' ROW_NUMBER keeps one row per DisplayName, the one with the latest
+            ' ROW_NUMBER keeps one row per ContactId, the one with the latest
             ' Availability.EndDate. That row is kept only if it ended before the cutoff.
             sql = "WITH MyRowSet AS (SELECT Contacts.DisplayName,Availability.EndDate,Contacts.ContactStatus,Contacts.ContactId,Contacts.DateStatusChanged,
-            ROW_NUMBER() OVER (PARTITION BY Contacts.DisplayName ORDER BY Contacts.DisplayName, Availability.EndDate DESC) AS RowNum 
+            ROW_NUMBER() OVER (PARTITION BY Contacts.ContactId ORDER BY Contacts.DisplayName, Availability.EndDate DESC) AS RowNum 
             FROM Contracts2 INNER JOIN 
             	Availability ON Contracts2.ContractId = Availability.ContractId INNER JOIN Contacts ON Contracts2.OperativeId = Contacts.ContactId) 
             SELECT * FROM MyRowSet 
@@ -43,7 +43,7 @@ Public Class SetNotWorkedStatus
             AND (DateStatusChanged<@initDate OR DateStatusChanged is null)"
 
             'This searches for contacts with an invalid dbs status They are already barred and CG status so back to being CG. IE they have been a teacher!
-            Dim sql2 As String = "SELECT Contacts.ContactId FROM Contacts INNER JOIN 
+            Dim sql2 As String = "SELECT DISTINCT Contacts.ContactId FROM Contacts INNER JOIN 
                                              Certifications ON Contacts.ContactId = Certifications.ContactId INNER JOIN 
                                              Certificates ON Certifications.CertificateId = Certificates.CertificateId 
                                              WHERE ((Contacts.ContactStatus= 'online' OR Contacts.ContactStatus= 'disclaimer' OR Contacts.ContactStatus like '%DBS') 
@@ -100,11 +100,14 @@ Public Class SetNotWorkedStatus
         Dim dayze As String = Date.Today.ToString("yyyy-MM-ddT08:00:00")
 
         Dim cmd As SqlCommand = Nothing
+        Dim tran As SqlTransaction = Nothing
         Try
             cmd = New SqlCommand("", Connection)
+            tran = Connection.BeginTransaction()
+            cmd.Transaction = tran
 
-            ' Statements commit one at a time. All status updates run before any log inserts, so a
-            ' failure part way through leaves earlier rows changed without log items.
+            ' All statements run in one transaction. All status updates run before any log inserts, and a
+            ' failure part way through rolls back every row.
             For Each dr As DataRow In dt.Rows
                 cmd.CommandText = sq
                 cmd.Parameters.Clear()
@@ -122,12 +125,14 @@ Public Class SetNotWorkedStatus
                 cmd.Parameters.AddWithValue("@subject", logSubject)
                 cmd.ExecuteNonQuery()
             Next
+            tran.Commit()
             Return True
         Catch ex As Exception
             EventLog1.WriteEntry("SetNotWorkedStatus/SetStatus " + ex.ToString)
             Return False
         Finally
             cmd.Dispose()
+            If tran IsNot Nothing Then tran.Dispose()
         End Try
     End Function
 

@@ -108,10 +108,10 @@ Public Class HousekeepingTests
 
     <Fact>
     Public Sub CareerGapRule1TakesTeachersWithoutAssignmentFor88Days()
-        ' gx8-ng-old's only assignment ended 100 days ago; gx8-ng-recent's latest ended 10 days ago.
+        ' gx8-ng-old's only assignment ended 100 days ago; gx8-ng-recent's latest ended 10 days ago. Both have one name.
         For Each a In {("old", "a", -100), ("recent", "a", -100), ("recent", "b", -10)}
             Dim id = "gx8-ng-" & a.Item1
-            If a.Item2 = "a" Then Db.Exec("INSERT INTO Contacts (ContactId, Descriptor, DisplayName, ContactStatus) VALUES (@p0, 2, @p0, 'online')", id)
+            If a.Item2 = "a" Then Db.Exec("INSERT INTO Contacts (ContactId, Descriptor, DisplayName, ContactStatus) VALUES (@p0, 2, 'Gx8 Teacher', 'online')", id)
             Db.Exec("INSERT INTO Contracts2 (ContractId, OperativeId) VALUES (@p0, @p1)", id & a.Item2, id)
             Db.Exec("INSERT INTO Availability (AvailabilityId, ContractId, EndDate) VALUES (@p0, @p0, @p1)", id & a.Item2, Date.Today.AddDays(a.Item3))
         Next
