@@ -252,6 +252,12 @@ Public Module Translate
             End If
             i += 1
         End While
+        ' table hints: X WITH (UPDLOCK, HOLDLOCK) -> X; a transaction here is BEGIN IMMEDIATE, which locks
+        i = 1
+        While i + 1 < t.Count
+            If t(i).IsWord("WITH") AndAlso t(i - 1).IsName AndAlso t(i + 1).IsOp("(") Then t.RemoveRange(i, MatchClose(t, i + 1) - i + 1)
+            i += 1
+        End While
         ' geography::Point(a, b, srid).STDistance(geography::Point(c, d, srid)) -> geodist(a, b, srid, c, d, srid)
         i = 0
         While i + 4 < t.Count
