@@ -325,6 +325,8 @@ Public Class Session
                 rest.Add(x.Emit()) : i += 1
             End If
         End While
+        ' SQL Server takes no negative length, such as nvarchar(-1)
+        If type.Any(Function(x) x.IsOp("-")) Then Throw New SqlError("Incorrect syntax near '-'.", 102)
         Dim typeText = Translate.Emit(type)
         If identity AndAlso (pk OrElse Not forAdd) Then typeText = "INTEGER"
         parts.Add(typeText)
