@@ -1,7 +1,7 @@
 Imports System.Threading
 
 ''' <summary>
-''' File storage under RSFolder (J12), the CV list (J13) and database backups (J17).
+''' File storage under RSFolder, the CV list and database backups.
 ''' </summary>
 <Collection("service")>
 Public Class FilesTests
@@ -11,7 +11,7 @@ Public Class FilesTests
         Me.fixture = fixture
     End Sub
 
-    ' J12: a client's file saved, read back, listed, moved and deleted through RSFiles1.rem.
+    ' A client's file saved, read back, listed, moved and deleted through RSFiles1.rem.
     <Fact>
     Public Sub ClientFilesAreSavedReadListedAndDeleted()
         Dim files = Remote(Of RSFiles1)()
@@ -75,7 +75,7 @@ Public Class FilesTests
         Assert.Equal(10, CInt(rows.Rows(0)(1)))
     End Sub
 
-    ' J13: a CV dropped into a candidate's folder while the service runs is listed, and unlisted when deleted.
+    ' A CV dropped into a candidate's folder while the service runs is listed, and unlisted when deleted.
     <Fact>
     Public Sub CvAddedWhileRunningIsListedUntilDeleted()
         Dim files = Remote(Of RSFiles1)()
@@ -112,7 +112,7 @@ Public Class FilesTests
         Assert.Equal(0, files.GetCVList("Folder = = 'x'").Rows.Count)
     End Sub
 
-    ' J17: Timer2 backs the database up once its BackupTime has passed, copies it into the weekday folder
+    ' Timer2 backs the database up once its BackupTime has passed, copies it into the weekday folder
     ' and sets LastBackup; the copy opens as a database with the rows written before it.
     <Fact>
     Public Sub Timer2BacksUpIntoWeekdayFolder()
@@ -152,7 +152,7 @@ Public Class FilesTests
         End Try
     End Sub
 
-    ' J17: the client's backup request writes <RSFolder><db>.bak through the stand-in's backup device.
+    ' The client's backup request writes <RSFolder><db>.bak through the stand-in's backup device.
     <Fact>
     Public Sub ClientBackupWritesDatabaseFile()
         Dim id = Key()

@@ -3,7 +3,7 @@ Imports System.Xml.Linq
 Imports Newtonsoft.Json.Linq
 
 ''' <summary>
-''' The FTP jobs (J30-J33): the files they upload to the FTP stand-in's folder.
+''' The FTP jobs: the files they upload to the FTP stand-in's folder.
 ''' </summary>
 <Collection("service")>
 Public Class FtpTests

@@ -1,6 +1,6 @@
 
 ''' <summary>
-''' Schema files, embargoes, clearances, status rules, assignment status and the disk-space mail (J2, J19-J24).
+''' Schema files, embargoes, clearances, status rules, assignment status and the disk-space mail.
 ''' </summary>
 <Collection("service")>
 Public Class HousekeepingTests

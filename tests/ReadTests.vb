@@ -1,6 +1,6 @@
 
 ''' <summary>
-''' The client's reads (J3-J7, J16) through the remoting objects the service registers, on rows each test inserts.
+''' The client's reads through the remoting objects the service registers, on rows each test inserts.
 ''' </summary>
 <Collection("service")>
 Public Class ReadTests

@@ -1,5 +1,5 @@
 ''' <summary>
-''' Saved and Boolean searches (J15), proximity and geocodes (J14), the geodata fill (J25), CV search and auto-skilling (J18).
+''' Saved and Boolean searches, proximity and geocodes, the geodata fill, CV search and auto-skilling.
 ''' </summary>
 <Collection("service")>
 Public Class SearchTests

@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' J34 on one machine: the ST8 row's queue is the one the ST7 row reads, so what MSQOut sends comes back
+''' Inter-site sync on one machine: the ST8 row's queue is the one the ST7 row reads, so what MSQOut sends comes back
 ''' through MSQIn. The queues are made as Timer3 makes them, once; the Services rows are then removed.
 ''' </summary>
 <Collection("service")>
