@@ -124,25 +124,25 @@ Public Class MSQOut
             ' For each incomplete output message in the DB table...
             For Each attachDR In dTableCopy.Rows
                 Select Case attachDR("AttachmentType")
-                    Case 32 ' Diff gram
+                    Case MsgType.DBUpdate ' Diff gram
                         blnDone = DiffgramMessage(attachDR)
-                    Case 33 ' Send File
+                    Case MsgType.Attachment ' Send File
                         blnDone = SendFile(attachDR)
-                    Case 34 ' Delete File
+                    Case MsgType.DeleteAttachment ' Delete File
                         blnDone = DeleteFileMessage(attachDR)
-                    Case 35 ' Move File
+                    Case MsgType.MoveAttachment ' Move File
                         blnDone = MoveFileMessage(attachDR)
-                    Case 36 ' Change User Name for Folder
+                    Case MsgType.ChangeUser ' Change User Name for Folder
                         blnDone = ChangeUserMessage(attachDR)
-                    Case 37 ' Request Dataset From Client
+                    Case MsgType.GetAttachment ' Request Dataset From Client
                         blnDone = DatasetReqMessage(attachDR)
-                    Case 38 ' Send Dataset to Client
+                    Case MsgType.Dataset ' Send Dataset to Client
                         blnDone = SendDatasetMessage(attachDR)
-                    Case 39 ' Send Sql Command
+                    Case MsgType.DBCommands ' Send Sql Command
                         blnDone = SQLCommandMessage(attachDR)
-                    Case 46 ' Delete Item
+                    Case MsgType.DeleteItem ' Delete Item
                         blnDone = DeleteItemMessage(attachDR)
-                    Case 47 ' Change User Name for whole database
+                    Case MsgType.FullChangeUser ' Change User Name for whole database
                         blnDone = FullChangeUserMessage(attachDR)
                 End Select
                 ' Column 0 is taken as the AttachmentId. A row is deleted whenever its handler
@@ -207,7 +207,7 @@ Public Class MSQOut
                 If String.IsNullOrEmpty(destination) Or destination = siteNames(i).ToString Then
                     oMessage = New Message(ds)
                     oMessage.Recoverable = True
-                    oMessage.AppSpecific = 32
+                    oMessage.AppSpecific = MsgType.DBUpdate
                     oMessage.Label = My.Computer.Name
                     ' The Extension carries the sending machine name as ASCII bytes.
                     oMessage.Extension = AE.GetBytes(My.Computer.Name)
@@ -259,7 +259,7 @@ Public Class MSQOut
                     ' the default XML formatter.
                     oMessage.Formatter = New BinaryMessageFormatter()
                     oMessage.Recoverable = True
-                    oMessage.AppSpecific = 33
+                    oMessage.AppSpecific = MsgType.Attachment
                     ' The label carries the Ref path so the receiver knows the file's name.
                     oMessage.Label = dr("Ref").ToString
                     oMessage.Extension = AE.GetBytes(My.Computer.Name)
@@ -291,7 +291,7 @@ Public Class MSQOut
             For i = 0 To queueCount - 1
                 oMessage = New Message(dr("Ref").ToString)
                 oMessage.Recoverable = True
-                oMessage.AppSpecific = 34  ' Delete file message
+                oMessage.AppSpecific = MsgType.DeleteAttachment  ' Delete file message
                 oMessage.Label = dr("Ref").ToString
                 RRdata.outputQ(i).Send(oMessage)
                 oMessage.Dispose()
@@ -316,7 +316,7 @@ Public Class MSQOut
             For i = 0 To queueCount - 1
                 oMessage = New Message(dr("Ref").ToString)
                 oMessage.Recoverable = True
-                oMessage.AppSpecific = 35  ' Move file message
+                oMessage.AppSpecific = MsgType.MoveAttachment  ' Move file message
                 oMessage.Label = dr("Filename").ToString
                 RRdata.outputQ(i).Send(oMessage)
                 oMessage.Dispose()
@@ -340,7 +340,7 @@ Public Class MSQOut
             For i = 0 To queueCount - 1
                 oMessage = New Message(dr("Ref").ToString)
                 oMessage.Recoverable = True
-                oMessage.AppSpecific = 47  ' Change Full User Name
+                oMessage.AppSpecific = MsgType.FullChangeUser  ' Change Full User Name
                 oMessage.Label = dr("Folder").ToString
                 RRdata.outputQ(i).Send(oMessage)
                 oMessage.Dispose()
@@ -365,7 +365,7 @@ Public Class MSQOut
             For i = 0 To queueCount - 1
                 oMessage = New Message(dr("Ref").ToString)
                 oMessage.Recoverable = True
-                oMessage.AppSpecific = 36  ' Change User Name
+                oMessage.AppSpecific = MsgType.ChangeUser  ' Change User Name
                 oMessage.Label = dr("Folder").ToString
                 RRdata.outputQ(i).Send(oMessage)
                 oMessage.Dispose()
@@ -393,7 +393,7 @@ Public Class MSQOut
                 If RRdata.outputQ(i).Path.ToLower.Contains(dr("Id").ToString.ToLower) Then
                     oMessage = New Message(dr("Ref").ToString)
                     oMessage.Recoverable = True
-                    oMessage.AppSpecific = 37
+                    oMessage.AppSpecific = MsgType.GetAttachment
                     oMessage.Label = dr("Folder").ToString
                     oMessage.Extension = AE.GetBytes(My.Computer.Name)
                     RRdata.outputQ(i).Send(oMessage)
@@ -471,7 +471,7 @@ Public Class MSQOut
                 If RRdata.outputQ(i).Path.ToLower.Contains(dr("Id").ToString.ToLower) Then
                     oMessage = New Message(ds)
                     oMessage.Recoverable = True
-                    oMessage.AppSpecific = 38
+                    oMessage.AppSpecific = MsgType.Dataset
                     oMessage.Label = "Dataset"
                     oMessage.Extension = AE.GetBytes(My.Computer.Name)
                     RRdata.outputQ(i).Send(oMessage)
@@ -500,7 +500,7 @@ Public Class MSQOut
                 ' The command text is stored split across Ref and Filename and is joined here.
                 oMessage = New Message(dr("Ref").ToString & dr("Filename").ToString)
                 oMessage.Recoverable = True
-                oMessage.AppSpecific = 39
+                oMessage.AppSpecific = MsgType.DBCommands
                 oMessage.Label = "SQL Command"
 
                 RRdata.outputQ(i).Send(oMessage)
@@ -525,7 +525,7 @@ Public Class MSQOut
             For i = 0 To queueCount - 1
                 oMessage = New Message(dr("Ref").ToString)
                 oMessage.Recoverable = True
-                oMessage.AppSpecific = 46  ' Delete item message
+                oMessage.AppSpecific = MsgType.DeleteItem  ' Delete item message
                 oMessage.Label = dr("Id").ToString
                 RRdata.outputQ(i).Send(oMessage)
                 oMessage.Dispose()

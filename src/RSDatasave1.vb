@@ -559,7 +559,7 @@ Public Class RSDatasave1
 
 
                 If RRdata.sendViaMSMQ Then
-                    CreateSyncAttachment(47, "", FromUser, ToUser, "", "", cn)
+                    CreateSyncAttachment(MsgType.FullChangeUser, "", FromUser, ToUser, "", "", cn)
                 End If
 
                 cn.Close()

@@ -78,7 +78,7 @@ Public Class RSFiles1
                 objStreamWriter.Dispose()
             End Try
             If RRdata.sendViaMSMQ Then
-                CreateSyncAttachment(33, "", sActual_Filename, "", "", "")
+                CreateSyncAttachment(MsgType.Attachment, "", sActual_Filename, "", "", "")
             End If
             Return True
         Catch ex As Exception
@@ -106,7 +106,7 @@ Public Class RSFiles1
             oWriteBinary.Write(Content, 0, Content.GetLength(0))
             oWriteBinary.Flush()
             If RRdata.sendViaMSMQ Then
-                CreateSyncAttachment(33, "", sFilename, "", "", "")
+                CreateSyncAttachment(MsgType.Attachment, "", sFilename, "", "", "")
             End If
         Catch ex As Exception
             MessageBox.Show(ex.ToString)
@@ -158,7 +158,7 @@ Public Class RSFiles1
             Dim sFullName As String = GetFileName(Filename)
             System.IO.File.Delete(sFullName)
             If RRdata.sendViaMSMQ Then
-                CreateSyncAttachment(34, "", sFullName, "", "", "")
+                CreateSyncAttachment(MsgType.DeleteAttachment, "", sFullName, "", "", "")
             End If
             Return True
         Catch ex As Exception
