@@ -131,13 +131,13 @@ Public Class DBUpdate
     Private Sub GetDBSchema()
 
         Try
-            Using largeladiesconn As New SqlConnection(RRdata.ConnectString)
-                largeladiesconn.Open()
+            Using connection As New SqlConnection(RRdata.ConnectString)
+                connection.Open()
                 dt = New DataTable("Tables")
-                Dim da As New SqlDataAdapter("Select * FROM information_schema.Columns", largeladiesconn)
+                Dim da As New SqlDataAdapter("Select * FROM information_schema.Columns", connection)
                 da.Fill(dt)
                 da.Dispose()
-                largeladiesconn.Close()
+                connection.Close()
             End Using
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry("DBUpdate/GetDBSchema " & ex.ToString)
@@ -153,10 +153,10 @@ Public Class DBUpdate
         Dim rows As Integer = 0
         Try
 
-            Using largeladiesconn As New SqlConnection(RRdata.ConnectString)
-                largeladiesconn.Open()
-                rows = New SqlCommand(cmd, largeladiesconn).ExecuteNonQuery
-                largeladiesconn.Close()
+            Using connection As New SqlConnection(RRdata.ConnectString)
+                connection.Open()
+                rows = New SqlCommand(cmd, connection).ExecuteNonQuery
+                connection.Close()
             End Using
             RRdata.EventLog1.WriteEntry("DBUpdate/Command Sent: " & cmd)
         Catch ex As Exception

@@ -600,7 +600,7 @@ Public Class MSQOut
         Dim msgPropertyFilter As New System.Messaging.MessagePropertyFilter
         Dim counter As New System.Diagnostics.PerformanceCounter
         Dim sample1 As CounterSample
-        Dim lengthDifference As Integer
+        Dim queueLength As Integer
 
         Try
             counter.CategoryName = "MSMQ Queue"
@@ -614,11 +614,11 @@ Public Class MSQOut
 
             ' This is the counter's computed value from two samples taken 100 ms apart. It is
             ' compared against QueueLengthAlert.
-            lengthDifference = CType(CounterSample.Calculate(sample1, counter.NextSample()), Integer)
-            If lengthDifference >= RRdata.QueueLengthAlert Then ' There are Queued output messages
+            queueLength = CType(CounterSample.Calculate(sample1, counter.NextSample()), Integer)
+            If queueLength >= RRdata.QueueLengthAlert Then ' There are Queued output messages
                 If RRdata.AlertMailer IsNot Nothing Then RRdata.AlertMailer.SendMail("Messaging output queue length is " &
-                                           lengthDifference.ToString)
-                RRdata.EventLog1.WriteEntry("MSQ: Warning - Output queue length is " & lengthDifference.ToString)
+                                           queueLength.ToString)
+                RRdata.EventLog1.WriteEntry("MSQ: Warning - Output queue length is " & queueLength.ToString)
             End If
         Catch ex As Exception
             RRdata.EventLog1.WriteEntry("CheckQueueLength error: " & ex.ToString)

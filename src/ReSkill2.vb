@@ -359,7 +359,7 @@ Public Class ReSkill2
     ''' which callers treat as no hits.
     ''' </summary>
     Private Function WDS3Search(ByVal folder As String, ByVal searchString As String) As DataTable
-        Dim dada As OleDbDataAdapter
+        Dim adapter As OleDbDataAdapter
         Dim dt As New DataTable("SearchResults")
         Try
             ' Single quotes are doubled for the SQL literal, and the double quotes from
@@ -369,10 +369,10 @@ Public Class ReSkill2
             Using cn As New OleDbConnection("Provider=Search.CollatorDSO;Extended Properties='Application=Windows';")
                 Try
                     cn.Open()
-                    dada = New OleDbDataAdapter(sReq, cn)
-                    dada.Fill(dt)
+                    adapter = New OleDbDataAdapter(sReq, cn)
+                    adapter.Fill(dt)
                     cn.Close()
-                    dada.Dispose()
+                    adapter.Dispose()
                 Catch ex As Exception
                     RRdata.EventLog1.WriteEntry("AddSkills/WDS V4 Error in " + searchString + " " + ex.ToString)
                     dt.Clear()

@@ -303,10 +303,10 @@ Public Class Service1
                     Dim cmd As New SqlCommand("", myConnection)
                     Dim coForEmbargo As New List(Of String)
 
-                    Dim updateCmd As New SqlCommand("", myConnection)
-                    updateCmd.CommandText = "Select CompanyId FROM Companies Where EmbargoExpiry <= @today"
-                    updateCmd.Parameters.AddWithValue("@today", Date.Today.ToString("yyyy-MM-dd"))
-                    rdr = updateCmd.ExecuteReader
+                    Dim selectCmd As New SqlCommand("", myConnection)
+                    selectCmd.CommandText = "Select CompanyId FROM Companies Where EmbargoExpiry <= @today"
+                    selectCmd.Parameters.AddWithValue("@today", Date.Today.ToString("yyyy-MM-dd"))
+                    rdr = selectCmd.ExecuteReader
                     If rdr.HasRows Then
                         While rdr.Read
                             coForEmbargo.Add(rdr(0).ToString)
@@ -327,7 +327,7 @@ Public Class Service1
                         Next
                     End If
 
-                    updateCmd.Dispose()
+                    selectCmd.Dispose()
                     cmd.Dispose()
                     myConnection.Close()
                 End Using
@@ -444,8 +444,8 @@ Public Class Service1
                     RRdata.retrieveContactLogs = False
                 End If
 
-                Dim apptr As New SqlCommand("SELECT SettingsId From Settings Where Id=105", myConnection)
-                If apptr.ExecuteScalar Is Nothing Then
+                Dim teamRulesCommand As New SqlCommand("SELECT SettingsId From Settings Where Id=105", myConnection)
+                If teamRulesCommand.ExecuteScalar Is Nothing Then
                     RRdata.applyTeamRules = False
                 Else
                     RRdata.applyTeamRules = True
@@ -575,10 +575,10 @@ Public Class Service1
             Else
                 CheckGDPR()
 
-                Dim jjj() As DataRow = RRdata.dsClientData.Tables("Services").Select("ServiceType=45")
-                If jjj.Length > 0 And InBusinessHours() Then
+                Dim sharpSpringRows() As DataRow = RRdata.dsClientData.Tables("Services").Select("ServiceType=45")
+                If sharpSpringRows.Length > 0 And InBusinessHours() Then
                     Dim sharpspringImporter As New SharpSpring(RRdata.ConnectString)
-                    sharpspringImporter.ImportCandidates(jjj(0)("ConnectionString").ToString, jjj(0)("LogonName").ToString, jjj(0)("AuthorisationCode").ToString)
+                    sharpspringImporter.ImportCandidates(sharpSpringRows(0)("ConnectionString").ToString, sharpSpringRows(0)("LogonName").ToString, sharpSpringRows(0)("AuthorisationCode").ToString)
                 End If
 
                 If RRdata.notWorkingStatus = True Then
@@ -832,7 +832,7 @@ Public Class Service1
         Dim backOfficeRef As String
         Dim invoiceMailAdd As String
         Dim vatNumber As String
-        Dim brokenAddress As String
+        Dim accountsTelNo As String
         Dim vatExempt As Boolean
         Dim dtTerms As DataTable
         Dim invoiceMethod As String
@@ -866,7 +866,7 @@ Public Class Service1
         backOfficeRef = "" 'Client
         invoiceMailAdd = ""
         vatNumber = ""
-        brokenAddress = ""
+        accountsTelNo = ""
         vatExempt = False
         dtTerms = New DataTable
         invoiceMethod = ""
@@ -904,7 +904,7 @@ Public Class Service1
                     backOfficeRef = dtTerms.Rows(0)("BackOfficeRef").ToString
                     invoiceMailAdd = dtTerms.Rows(0)("InvoiceEmailAddress").ToString
 
-                    brokenAddress = dtTerms.Rows(0)("AccountsTelNo").ToString
+                    accountsTelNo = dtTerms.Rows(0)("AccountsTelNo").ToString
                 End If
 
                 If addressData.Rows.Count > 0 Then
@@ -947,7 +947,7 @@ Public Class Service1
                                    New XElement(XName.Get("ContactEmail", ""), invoiceMailAdd),
                                    New XElement(XName.Get("ContactCCEmail", ""), invoiceMailAdd),
                                    New XElement(XName.Get("ContactTelWork", ""), dr("WorkTel").ToString),
-                                   New XElement(XName.Get("ContactEmailNo", ""), brokenAddress),
+                                   New XElement(XName.Get("ContactEmailNo", ""), accountsTelNo),
                                    New XElement(XName.Get("ContactFaxNo", ""), dr("Fax").ToString),
                                    New XElement(XName.Get("ContactOkToEmail", ""), invoiceMethod)))
 
@@ -1717,7 +1717,7 @@ Public Class Service1
     End Sub
 
     Private Function RemindersToFile(ByRef dtInterviews As DataTable) As String
-        Dim tts As String
+        Dim interviewDateText As String
         Dim xsettings As New XmlWriterSettings()
         xsettings.Indent = True
         xsettings.IndentChars = ("    ")
@@ -1739,12 +1739,12 @@ Public Class Service1
                     dr("AlsoKnownAs") = split(0)
                 End If
 
-                tts = CDate(dr("InterviewDate")).ToString("dd.MM.yyyy") & " " & CDate(dr("InterviewDate")).ToString("HH:mm")
+                interviewDateText = CDate(dr("InterviewDate")).ToString("dd.MM.yyyy") & " " & CDate(dr("InterviewDate")).ToString("HH:mm")
 
                 oXmlOut.WriteStartElement("Reminder")
                 oXmlOut.WriteElementString("Type", "Interview")
                 oXmlOut.WriteElementString("Name", dr("DisplayName").ToString)
-                oXmlOut.WriteElementString("InterviewDate", tts)
+                oXmlOut.WriteElementString("InterviewDate", interviewDateText)
                 oXmlOut.WriteElementString("aka", dr("AlsoKnownAs").ToString)
                 oXmlOut.WriteElementString("CompanyName", dr("Company").ToString)
                 oXmlOut.WriteElementString("Location", dr("Location").ToString)
@@ -1890,12 +1890,12 @@ Public Class Service1
 
                         'Here we are adding to the journal
 
-                        For Each xrd As DataRow In dtServices.Rows
+                        For Each serviceRow As DataRow In dtServices.Rows
                             cmd.Parameters.Clear()
                             cmd.Parameters.AddWithValue("@eventId", GetStringKey())
                             cmd.Parameters.AddWithValue("@eventDate", Date.Now.ToString("yyyy-MM-dd HH:mm"))
                             cmd.Parameters.AddWithValue("@username", uid)
-                            cmd.Parameters.AddWithValue("@text", xrd("ConnectionString").ToString)
+                            cmd.Parameters.AddWithValue("@text", serviceRow("ConnectionString").ToString)
                             cmd.Parameters.AddWithValue("@entityId", dr(0).ToString)
                             cmd.Parameters.AddWithValue("@name", StringLimit(dr("Company").ToString, 50))
                             cmd.Parameters.AddWithValue("@regDate", Date.Now.ToString("yyyy-MM-dd HH:mm"))
@@ -2084,15 +2084,15 @@ Public Class Service1
     Private Sub DradeLioVacancies(ByVal dt As DataTable, ByVal tempFile As String, ByVal emailAddress As String, ByRef connection As SqlConnection)
         Try
 
-            Dim dataString As New XmlWriterSettings()
-            dataString.Indent = True
-            dataString.IndentChars = ("    ")
+            Dim writerSettings As New XmlWriterSettings()
+            writerSettings.Indent = True
+            writerSettings.IndentChars = ("    ")
 
             'Prepare temporary file and tables
             Dim vacancyNote As DataTable = RRdata.dsClientData.Tables("Notes").Clone
             Dim noteBuilder As New Text.StringBuilder
 
-            Using dest As XmlWriter = XmlWriter.Create(tempFile, dataString)
+            Using dest As XmlWriter = XmlWriter.Create(tempFile, writerSettings)
 
                 dest.WriteStartDocument()
                 dest.WriteStartElement("Vacancies")
@@ -2291,7 +2291,7 @@ Public Class Service1
 
         Dim dtServices As DataTable = RRdata.dsClientData.Tables("Services").Clone
 
-        Dim xmlStr As Byte()
+        Dim jsonBytes As Byte()
 
         Dim rowDetails As DataRow
 
@@ -2373,8 +2373,8 @@ Public Class Service1
                 dtDetails.Dispose()
                 checkConnection.Close()
 
-                Dim syz As Object = JsonConvert.SerializeObject(summaryList, Newtonsoft.Json.Formatting.None)
-                xmlStr = Text.Encoding.UTF8.GetBytes(syz)
+                Dim summaryJson As String = JsonConvert.SerializeObject(summaryList, Newtonsoft.Json.Formatting.None)
+                jsonBytes = Text.Encoding.UTF8.GetBytes(summaryJson)
 
                 Dim ftpRS As FtpWebRequest = CType(WebRequest.Create("ftp://" & rowDetails("ConnectionString").ToString & "/" & rowDetails("Description").ToString), FtpWebRequest)
                 ftpRS.Credentials = New NetworkCredential(rowDetails("LogonName").ToString.Trim, rowDetails("Password").ToString.Trim)
@@ -2383,7 +2383,7 @@ Public Class Service1
                 ftpRS.Method = WebRequestMethods.Ftp.UploadFile
 
                 Dim setReqStream As IO.Stream = ftpRS.GetRequestStream()
-                setReqStream.Write(xmlStr, 0, xmlStr.Length)
+                setReqStream.Write(jsonBytes, 0, jsonBytes.Length)
                 setReqStream.Flush()
                 setReqStream.Close()
                 setReqStream.Dispose()
@@ -2524,7 +2524,7 @@ Public Class Service1
             Dim lastBackup As Object = Nothing
             Dim backupFolder As String = ""
             Dim dtBackup As New DataTable
-            Dim servicesDate As String = ""
+            Dim backupFilePath As String = ""
 
             Dim backupCheck As SqlCommand
             Dim servicesDevice As String
@@ -2584,7 +2584,7 @@ Public Class Service1
                     servicesDevice = backupCheck.ExecuteScalar()
                     backupCheck.Dispose()
                     backupCheck = New Data.SqlClient.SqlCommand("Select physical_name From sys.backup_devices Where Name ='RSDataBackup'", sqlconnection2)
-                    servicesDate = backupCheck.ExecuteScalar()
+                    backupFilePath = backupCheck.ExecuteScalar()
 
                     sqlconnection2.Close()
                 End Using
@@ -2605,7 +2605,7 @@ Public Class Service1
                         backupCheck.ExecuteNonQuery()
                         sqlconnection2.Close()
                         backupCheck.Dispose()
-                        servicesDate = RRdata.RSFolder & "\" & RRdata.dbName & ".bak"
+                        backupFilePath = RRdata.RSFolder & "\" & RRdata.dbName & ".bak"
                     End Using
                 End If
 
@@ -2616,7 +2616,7 @@ Public Class Service1
             End Try
 
             'In either case delete the existing backup if it has the same functional name (overwriting does not work all the time)
-            If System.IO.File.Exists(servicesDate) Then System.IO.File.Delete(servicesDate)
+            If System.IO.File.Exists(backupFilePath) Then System.IO.File.Delete(backupFilePath)
 
             Try
                 Using sqlconnection2 As New SqlConnection(RRdata.ConnectString)

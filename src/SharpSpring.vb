@@ -349,8 +349,8 @@ Public Class SharpSpring
         Dim request As RestSharp.RestRequest = Nothing
         Dim Response As IRestResponse
 
-        Dim reqda As String = "{'method':'deleteLeads','params':{'objects':[X]},'id':111}"
-        Dim reqString As String = reqda.ToString.Replace("'", Chr(34))
+        Dim deleteRequestTemplate As String = "{'method':'deleteLeads','params':{'objects':[X]},'id':111}"
+        Dim reqString As String = deleteRequestTemplate.ToString.Replace("'", Chr(34))
         Dim listString As StringBuilder
 
         Try
@@ -362,7 +362,7 @@ Public Class SharpSpring
                 listString.Append("{'id':'" & key.ToString & "'},")
             Next
 
-            reqString = reqda.Replace("X", listString.ToString.Substring(0, listString.ToString.LastIndexOf(",")))
+            reqString = deleteRequestTemplate.Replace("X", listString.ToString.Substring(0, listString.ToString.LastIndexOf(",")))
             reqString = reqString.ToString.Replace("'", Chr(34))
 
             Dim client As New RestClient(url)
