@@ -137,9 +137,7 @@ Public Class ContactsExport
             ce.TelTemplate = dr("TelTemplate").ToString
             ce.MobileTelTemplate = dr("MobileTelTemplate").ToString
             ce.HomeTelTemplate = dr("HomeTelTemplate").ToString
-            ' IsNull(...).ToString gives "True" or "False", which VB converts back to a Boolean
-            ' for the If test.
-            If dr.IsNull("Newsletter").ToString Then
+            If dr.IsNull("Newsletter") Then
                 ce.Newsletter = False
             Else
                 ce.Newsletter = dr("Newsletter")
@@ -155,12 +153,12 @@ Public Class ContactsExport
             ce.NINumber = dr("NINumber").ToString
             ce.Nationality = dr("Nationality").ToString
             ce.Nationality2 = dr("Nationality2").ToString
-            If dr.IsNull("WorkPermitRequired").ToString Then
+            If dr.IsNull("WorkPermitRequired") Then
                 ce.WorkPermitRequired = False
             Else
                 ce.WorkPermitRequired = dr("WorkPermitRequired")
             End If
-            If dr.IsNull("HasWorkPermit").ToString Then
+            If dr.IsNull("HasWorkPermit") Then
                 ce.HasWorkPermit = False
             Else
                 ce.HasWorkPermit = dr("HasWorkPermit")

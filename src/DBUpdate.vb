@@ -108,7 +108,7 @@ Public Class DBUpdate
                                         If col.MaxLength = Integer.MaxValue Then
                                             sql = String.Format("Alter Table {0} Alter Column {1} nvarchar(MAX)", table.TableName, col.ColumnName)
                                             SendSQL(sql)
-                                        ElseIf CInt(col.MaxLength.ToString) > CInt(rows(0)("Character_Maximum_Length").ToString) Then
+                                        ElseIf col.MaxLength > maxlen Then
                                             sql = String.Format("Alter Table {0} Alter Column {1} nvarchar({2})", table.TableName, col.ColumnName, col.MaxLength.ToString)
                                             SendSQL(sql)
                                         End If

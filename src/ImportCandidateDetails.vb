@@ -159,7 +159,7 @@ Public Class ImportCandidateDetails
 
                 ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_3").Value, "UKEligible")
 
-                If String.Equals(docx.Root.Element("profile").Element("info_3").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_3").Value.ToLower, "yes") Then
                     SetEligibleToWork(cand)
                 End If
 
@@ -171,7 +171,7 @@ Public Class ImportCandidateDetails
 
                 ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_4").Value, "IndustrialClean")
 
-                If String.Equals(docx.Root.Element("profile").Element("info_4").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_4").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "Industrial Clean")
                 End If
 
@@ -196,7 +196,7 @@ Public Class ImportCandidateDetails
                 ' anything else gives Not Used.
                 subSector = "Not Used"
 
-                If docx.Root.Element("profile").Element("info_5_desc1") IsNot Nothing AndAlso String.Equals(docx.Root.Element("profile").Element("info_5_desc1").Value.ToString.ToLower, "yes") Then
+                If docx.Root.Element("profile").Element("info_5_desc1") IsNot Nothing AndAlso String.Equals(docx.Root.Element("profile").Element("info_5_desc1").Value.ToLower, "yes") Then
 
                     subSector = "Used"
 
@@ -228,7 +228,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_7_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_7").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_7").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "Willing to work")
                 End If
 
@@ -244,7 +244,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_8_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_8").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_8").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "Quality Engineer")
                 End If
 
@@ -260,7 +260,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_9_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_9").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_9").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "Production Line")
                 End If
 
@@ -276,7 +276,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_10_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_10").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_10").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "Team Leader")
                 End If
 
@@ -292,7 +292,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_11_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_11").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_11").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "FLT")
                 End If
 
@@ -308,7 +308,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_12_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_12").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_12").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "HGV")
                 End If
 
@@ -324,7 +324,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_13_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_13").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_13").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "Quality Inspector")
                 End If
 
@@ -415,7 +415,7 @@ Public Class ImportCandidateDetails
             If docx.Root.Element("profile").Element("info_23") IsNot Nothing Then
                 Dim profileItemInstance As String = ProcessQuestion(cand.ContactId, docx.Root.Element("profile").Element("info_23").Value, "Healthy")
 
-                If String.Equals(docx.Root.Element("profile").Element("info_23").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_23").Value.ToLower, "yes") Then
                     AddKeySkill(cand, "Healthy")
                 End If
 
@@ -498,7 +498,7 @@ Public Class ImportCandidateDetails
                     SetProfileText(profileItemInstance, docx.Root.Element("profile").Element("info_25_desc1").Value)
                 End If
 
-                If String.Equals(docx.Root.Element("profile").Element("info_25").Value.ToString.ToLower, "yes") Then
+                If String.Equals(docx.Root.Element("profile").Element("info_25").Value.ToLower, "yes") Then
 
                     ' The Used or Not Used value from info_5 is passed as the sector name, with
                     ' PPE as the segment within it.
@@ -632,9 +632,7 @@ Public Class ImportCandidateDetails
 
         End Select
 
-        Dim profileItemInstance As String = SetProfile(contactId, ident, flag)
-
-        Return profileItemInstance
+        Return SetProfile(contactId, ident, flag)
 
     End Function
 
@@ -691,7 +689,7 @@ Public Class ImportCandidateDetails
 
                 cmd.CommandText = String.Format(sqlU, pio, value)
 
-                Dim i As String = cmd.ExecuteNonQuery.ToString
+                cmd.ExecuteNonQuery()
 
             End If
 

@@ -228,7 +228,7 @@ Public Class ReSkill2
     Private Sub SetHasSkills(ByRef connection As SqlConnection)
         Try
             Dim cmd As New SqlCommand("", connection)
-            cmd.CommandText = String.Format("Update Contacts Set HasSkills = 'False' Where Descriptor = 2")
+            cmd.CommandText = "Update Contacts Set HasSkills = 'False' Where Descriptor = 2"
             cmd.ExecuteScalar()
             cmd.CommandText = "Update Contacts Set HasSkills = 'True' Where Descriptor= 2 AND Exists (Select * From SkillInstances where Contacts.Contactid=ObjectId)"
             cmd.ExecuteScalar()

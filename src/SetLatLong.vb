@@ -137,7 +137,7 @@ Public Class SetLatLong
                     End Select
                     If Not String.IsNullOrWhiteSpace(thisReader(1).ToString.Trim) Then
                         'country only used for postcode format
-                        Dim parts As String() = thisReader(1).ToString.ToUpper.Replace("'", "").Split(CType(" ", Char))
+                        Dim parts As String() = thisReader(1).ToString.ToUpper.Replace("'", "").Split(" "c)
                         If Not String.IsNullOrEmpty(parts(0)) Then
                             'Check Database for geocode
                             Dim iGeoData As Decimal() = GetGeoCodes(country, parts(0), geoUpdateConnection)
@@ -185,7 +185,7 @@ Public Class SetLatLong
                     End Select
                     If Not String.IsNullOrWhiteSpace(thisReader(1).ToString.Trim) Then
                         'country only used for postcode format
-                        Dim parts As String() = thisReader(1).ToString.ToUpper.Replace("'", "").Split(CType(" ", Char))
+                        Dim parts As String() = thisReader(1).ToString.ToUpper.Replace("'", "").Split(" "c)
                         If Not String.IsNullOrEmpty(parts(0)) Then
                             'Check Database for geocode
                             Dim iGeoData As Decimal() = GetGeoCodes(country, parts(0), geoUpdateConnection)

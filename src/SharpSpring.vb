@@ -67,8 +67,8 @@ Public Class SharpSpring
 
         Dim request As RestSharp.RestRequest = Nothing
         Dim reqString As String = "{'method':'getLeads','params':{'where':{},'limit':'500','offset':'X'},'id':101}"
-        reqString = reqString.ToString.Replace("'", Chr(34))
-        reqString = reqString.ToString.Replace("X", offset.ToString)
+        reqString = reqString.Replace("'", Chr(34))
+        reqString = reqString.Replace("X", offset.ToString)
 
         Try
             Dim client As New RestClient(url)
@@ -350,7 +350,7 @@ Public Class SharpSpring
         Dim Response As IRestResponse
 
         Dim deleteRequestTemplate As String = "{'method':'deleteLeads','params':{'objects':[X]},'id':111}"
-        Dim reqString As String = deleteRequestTemplate.ToString.Replace("'", Chr(34))
+        Dim reqString As String = deleteRequestTemplate.Replace("'", Chr(34))
         Dim listString As StringBuilder
 
         Try
@@ -363,7 +363,7 @@ Public Class SharpSpring
             Next
 
             reqString = deleteRequestTemplate.Replace("X", listString.ToString.Substring(0, listString.ToString.LastIndexOf(",")))
-            reqString = reqString.ToString.Replace("'", Chr(34))
+            reqString = reqString.Replace("'", Chr(34))
 
             Dim client As New RestClient(url)
 

@@ -147,7 +147,7 @@ Public Class WDS1
             Select Case proximityParams("Table")
                 Case "Clients"
                     table = "Contacts"
-                    whereClause = String.Format("WHERE (Descriptor = 1)")
+                    whereClause = "WHERE (Descriptor = 1)"
                     If proximityParams.ContainsKey("TeamCode") And applyTeamRules Then
                         If Not String.IsNullOrEmpty(proximityParams("TeamCode")) Then
                             whereClause &= String.Format(" And (AccessList Like N'%{0}%')", CStr(proximityParams("TeamCode")).Replace("'", "''"))
@@ -155,7 +155,7 @@ Public Class WDS1
                     End If
                 Case "Candidates"
                     table = "Contacts"
-                    whereClause = String.Format("WHERE (Descriptor = 2)")
+                    whereClause = "WHERE (Descriptor = 2)"
                     If proximityParams.ContainsKey("TeamCode") And applyTeamRules Then
                         If Not String.IsNullOrEmpty(proximityParams("TeamCode")) Then
                             whereClause &= String.Format(" AND (AccessList LIKE N'%{0}%')", CStr(proximityParams("TeamCode")).Replace("'", "''"))
