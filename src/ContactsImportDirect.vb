@@ -127,8 +127,9 @@ Public Class ContactsImportDirect
             ' A failed conversion drops the message; if only the candidate fails, the contact row
             ' is still saved.
             If newContact Is Nothing Then Exit Sub
-            Dim buffered As Boolean = dsData.Tables("Contacts").Rows.Find(newContact(0)) IsNot Nothing
-            newContact = AddOrReplace(dsData.Tables("Contacts"), newContact)
+            Dim kept As DataRow = AddOrReplace(dsData.Tables("Contacts"), newContact)
+            Dim buffered As Boolean = kept IsNot newContact
+            newContact = kept
             Dim newCandidate As DataRow = PopulateCandidateObj(dsData.Tables("Candidates"), contact)
             If newCandidate IsNot Nothing Then newCandidate = AddOrReplace(dsData.Tables("Candidates"), newCandidate)
 
