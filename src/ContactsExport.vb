@@ -45,11 +45,10 @@ Public Class ContactsExport
                 msaCont.Fill(dt)
                 msaCont.Dispose()
 
-                ' The flags are cleared before any message is sent. A row that later fails
-                ' conversion or sending stays cleared and is only reported in the event log, so
-                ' the next run will not pick it up.
-                cm.CommandText = "Update Contacts Set Export = 'false' Where Export='true'"
-                cm.ExecuteNonQuery()
+                ' The flags of the rows read are cleared before any message is sent. A row that
+                ' later fails conversion or sending stays cleared and is only reported in the
+                ' event log, so the next run will not pick it up.
+                ClearExportFlags(cm, "Contacts", "ContactId", dt)
                 cm.Dispose()
 
                 For Each dr As DataRow In dt.Rows
@@ -78,6 +77,18 @@ Public Class ContactsExport
             EventLog1.WriteEntry("Error in Export Contacts " & ex.ToString)
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Clears the Export flag of the rows read, and of no other.
+    ''' </summary>
+    Private Sub ClearExportFlags(cm As SqlCommand, table As String, keyColumn As String, dt As DataTable)
+        cm.CommandText = String.Format("Update {0} Set Export = 'false' Where {1} = @Id", table, keyColumn)
+        For Each dr As DataRow In dt.Rows
+            cm.Parameters.Clear()
+            cm.Parameters.AddWithValue("@Id", dr(keyColumn))
+            cm.ExecuteNonQuery()
+        Next
     End Sub
 
     Private Function GetJsonContacts(ByRef dr As DataRow) As String
@@ -198,8 +209,7 @@ Public Class ContactsExport
                 msaBank.Dispose()
 
                 'then reset the export field
-                cm.CommandText = "Update BankDetails Set Export = 'false' Where Export='true'"
-                cm.ExecuteNonQuery()
+                ClearExportFlags(cm, "BankDetails", "BankDetailsId", dt)
                 cm.Dispose()
 
                 For Each dr As DataRow In dt.Rows
@@ -274,8 +284,7 @@ Public Class ContactsExport
                 msaContracts.Dispose()
 
                 'then reset the export field
-                cm.CommandText = "Update Contracts2 Set Export = 'false' Where Export='true'"
-                cm.ExecuteNonQuery()
+                ClearExportFlags(cm, "Contracts2", "ContractId", dt)
                 cm.Dispose()
 
                 For Each dr As DataRow In dt.Rows

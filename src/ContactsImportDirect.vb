@@ -89,8 +89,8 @@ Public Class ContactsImportDirect
                         ' The command builder needs a primary key in this result to make UPDATE
                         ' commands.
                         Dim da As New SqlDataAdapter(String.Format("SELECT * FROM {0}", dt), connection)
-                        ' A failing row is marked with its error and skipped, so the other rows
-                        ' are still saved.
+                        ' A failing row is marked with its error, logged below and skipped, so
+                        ' the other rows are still saved.
                         da.ContinueUpdateOnError = True
                         Dim sbd As New SqlClient.SqlCommandBuilder(da)
                         ' SetAllValues writes every column on UPDATE, and OverwriteChanges keys
@@ -100,6 +100,9 @@ Public Class ContactsImportDirect
                         sbd.ConflictOption = ConflictOption.OverwriteChanges
                         da.AcceptChangesDuringUpdate = False
                         da.Update(dt)
+                        For Each errorRow As DataRow In dt.GetErrors
+                            RRdata.EventLog1.WriteEntry("ContactsImport save error " & dt.TableName & " " & errorRow(0).ToString & " " & errorRow.RowError)
+                        Next
                         da.Dispose()
                         sbd.Dispose()
                     End If

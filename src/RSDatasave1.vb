@@ -626,8 +626,8 @@ Public Class RSDatasave1
     Public Function SQLNonQuery(command As String) As Boolean
         Dim newCommand As String
 
-        If command.ToLower.StartsWith("drop") Then Return False
-        If command.ToLower.StartsWith("delete") Then
+        If command.TrimStart.ToLower.StartsWith("drop") Then Return False
+        If command.TrimStart.ToLower.StartsWith("delete") Then
             If command = "Delete From Contacts Where DisplayName Like 'Click Name%'" Then Return False
             If command.ToLower.Contains("displayname like 'click name") Then Return False
         End If

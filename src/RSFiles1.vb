@@ -175,9 +175,11 @@ Public Class RSFiles1
             If Not System.IO.Directory.Exists(sFolder) Then System.IO.Directory.CreateDirectory(sFolder)
             System.IO.File.Move(GetFileName(Source), sTarget)
             If Source.StartsWith("CVData") Or Source.StartsWith("Candidate") Then
-                RRdata.dtCVs.Clear()
-                RRdata.ServiceRef.SetUpCVTable(RRdata.RSFolder & "CVDatabase", False)
-                RRdata.ServiceRef.SetUpCVTable(RRdata.RSFolder & "CandidatesCVs", True)
+                SyncLock RRdata.dtCVs
+                    RRdata.dtCVs.Clear()
+                    RRdata.ServiceRef.SetUpCVTable(RRdata.RSFolder & "CVDatabase", False)
+                    RRdata.ServiceRef.SetUpCVTable(RRdata.RSFolder & "CandidatesCVs", True)
+                End SyncLock
             End If
             Return True
         Catch ex As Exception

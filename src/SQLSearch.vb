@@ -689,6 +689,7 @@ Public Class SQLSearch
                     ' The UK search is done by the remote proximity service, which also works
                     ' out Distance, so the SQL path below is skipped.
                     UKProximity(params)
+                    item.ResultsCount = dtResults.Rows.Count
                     Exit Sub
                 Case "proximity-d"
                     params("Database") = 1
@@ -699,6 +700,7 @@ Public Class SQLSearch
                     ' SQL Server geography.
                     If IsSolneVex Then
                         ProximityByHaversine(item)
+                        item.ResultsCount = dtResults.Rows.Count
                         Exit Sub
                     End If
                 Case "proximity-us"
@@ -708,6 +710,7 @@ Public Class SQLSearch
                     adjust = 0.625
                     If IsSolneVex Then
                         ProximityByHaversine(item)
+                        item.ResultsCount = dtResults.Rows.Count
                         Exit Sub
                     End If
                 ' Search only sends the four proximity types here, so it never reaches this
@@ -776,8 +779,8 @@ Public Class SQLSearch
         Dim sql As SqlClient.SqlCommand
         Dim sdr As SqlClient.SqlDataReader
         Dim dr As DataRow
-        Dim col As DataColumn
         Dim ordinal As Integer
+        Dim distance As Double
 
         Select Case item.SearchType.ToLower
             Case "proximity", "proximity-uk"
@@ -849,9 +852,10 @@ Public Class SQLSearch
                 Dim newDR As DataRow = Nothing
                 For Each dr In postcodesDbTable.Rows
                     '----get search data latlong and calculate distance-----
-                    If surrounding.HaversineDistance(New LatLng(centreLat, centreLong),
+                    distance = surrounding.HaversineDistance(New LatLng(centreLat, centreLong),
                                 New LatLng(CDbl(dr("Latitude")), CDbl(dr("Longitude"))),
-                                CType(database, SurroundingClass.DistanceUnit)) <= CDbl(item.Oper) Then
+                                CType(database, SurroundingClass.DistanceUnit))
+                    If distance <= CDbl(item.Oper) Then
                         ' Each match reads its full row with a separate query on the same
                         ' connection. The reader must be closed before the next ExecuteReader.
                         sql.CommandText = String.Format("Select * From {0} Where {1} = '{2}'",
@@ -860,12 +864,12 @@ Public Class SQLSearch
                         If sdr.HasRows Then
                             sdr.Read()
                             newDR = dtResults.NewRow
-                            ' Values are copied by ordinal, so the columns returned by SELECT
-                            ' * must be in the same order as the cloned dtResults schema.
-                            For Each col In dtResults.Columns
-                                ordinal = col.Ordinal
-                                newDR(col.ColumnName) = sdr(ordinal)
+                            ' Values are copied by name, so columns of the cloned dtResults schema
+                            ' that the table lacks stay empty.
+                            For ordinal = 0 To sdr.FieldCount - 1
+                                If dtResults.Columns.Contains(sdr.GetName(ordinal)) Then newDR(sdr.GetName(ordinal)) = sdr(ordinal)
                             Next
+                            newDR("Distance") = Convert.ToInt32(distance)
                         End If
                         dtResults.Rows.Add(newDR)
                         sdr.Close()

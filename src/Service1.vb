@@ -544,10 +544,12 @@ Public Class Service1
                 RRdata.candidateSummariesSent = False
 
                 RRdata.alClientList.Clear()
-                RRdata.dtCVs.Clear()
+                SyncLock RRdata.dtCVs
+                    RRdata.dtCVs.Clear()
 
-                SetUpCVTable(RRdata.RSFolder & "CVDatabase", False)
-                SetUpCVTable(RRdata.RSFolder & "CandidatesCVs", True)
+                    SetUpCVTable(RRdata.RSFolder & "CVDatabase", False)
+                    SetUpCVTable(RRdata.RSFolder & "CandidatesCVs", True)
+                End SyncLock
 
                 If RRdata.dsClientData.Tables("Services").Select("ServiceType = 25").Length > 0 Then interviewAlertPending = True
 

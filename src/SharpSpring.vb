@@ -23,7 +23,7 @@ Public Class SharpSpring
 
         GetContactsList()
 
-        Dim finalurl As String = url.Replace("https", "http") & "?accountID=" & accountId & "&secretKey=" & secretKey
+        Dim finalurl As String = url & "?accountID=" & accountId & "&secretKey=" & secretKey
 
         Try
 
@@ -122,11 +122,11 @@ Public Class SharpSpring
                     If Not String.IsNullOrEmpty(cand.services_requested_5d8b703ac169b) Then
                         If cand.services_requested_5d8b703ac169b.Contains("looking for a job") Then
 
-                            cand.firstName = cand.firstName.ToString.Replace("'", "_")
-                            cand.lastName = cand.lastName.ToString.Replace("'", "_")
+                            cand.firstName = If(cand.firstName Is Nothing, "", cand.firstName.ToString.Replace("'", "_"))
+                            cand.lastName = If(cand.lastName Is Nothing, "", cand.lastName.ToString.Replace("'", "_"))
                             displayName = cand.firstName & " " & cand.lastName
 
-                            cand.emailAddress = cand.emailAddress.Replace("'", "_")
+                            cand.emailAddress = If(cand.emailAddress Is Nothing, "", cand.emailAddress.Replace("'", "_"))
 
                             If Not String.IsNullOrEmpty(cand.emailAddress) Then
                                 dup = CheckForDuplicate(cand.emailAddress)
@@ -138,12 +138,12 @@ Public Class SharpSpring
 
                                 counter = counter + 1
 
-                                cand.sector_5d8b71550f990 = cand.sector_5d8b71550f990.ToString.Replace("'", "_")
-                                cand.companyName = cand.companyName.ToString.Replace("'", "_")
+                                cand.sector_5d8b71550f990 = If(cand.sector_5d8b71550f990 Is Nothing, "", cand.sector_5d8b71550f990.ToString.Replace("'", "_"))
+                                cand.companyName = If(cand.companyName Is Nothing, "", cand.companyName.ToString.Replace("'", "_"))
                                 cand.mobilePhoneNumber = If(String.IsNullOrEmpty(cand.mobilePhoneNumber), "", cand.mobilePhoneNumber.ToString.Replace("'", "_"))
                                 cand.title = If(cand.title Is Nothing, "", cand.title.ToString.Replace("'", "_"))
-                                cand.location_5db99ea12f464 = cand.location_5db99ea12f464.ToString.Replace("'", "_")
-                                cand.cv_or_portfolio_5d8b719470dc3 = cand.cv_or_portfolio_5d8b719470dc3.ToString.Replace("'", "_")
+                                cand.location_5db99ea12f464 = If(cand.location_5db99ea12f464 Is Nothing, "", cand.location_5db99ea12f464.ToString.Replace("'", "_"))
+                                cand.cv_or_portfolio_5d8b719470dc3 = If(cand.cv_or_portfolio_5d8b719470dc3 Is Nothing, "", cand.cv_or_portfolio_5d8b719470dc3.ToString.Replace("'", "_"))
 
 
                                 command.Parameters.Clear()

@@ -166,7 +166,7 @@ Public Class WDS1
                     Id = "CompanyId"
                     If proximityParams.ContainsKey("TeamCode") And applyTeamRules Then
                         If Not String.IsNullOrEmpty(proximityParams("TeamCode")) Then
-                            whereClause &= String.Format(" And (AccessList Like N'%{0}%')", CStr(proximityParams("TeamCode")).Replace("'", "''"))
+                            whereClause = String.Format(" Where (AccessList Like N'%{0}%')", CStr(proximityParams("TeamCode")).Replace("'", "''"))
                         End If
                     End If
                 Case "Vacancies"

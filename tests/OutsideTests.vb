@@ -23,6 +23,9 @@ Public Class OutsideTests
         Db.Exec("Insert Into Candidates (ContactId, NINumber) Values (@p0, 'AB123456C')", id)
         Db.Exec("Insert Into BankDetails (BankDetailsId, BankName, SortCode, Export) Values (@p0, 'Gx Bank', '10-20-30', 'True')", id)
         Db.Exec("Insert Into Contracts2 (ContractId, OperativeId, CompanyName, PayPlan, ChargeRate, PayRate, EstimatedValue, RegDate, Export) Values (@p0, @p0, 'Gx Ltd', 1, 20, 15, 1000, '2026-01-02', 'True')", id)
+        ' A flagged contact with no candidate row is not sent, and keeps its flag.
+        Dim client = NewId("X")
+        Db.Exec("Insert Into Contacts (ContactId, Descriptor, DisplayName, Export) Values (@p0, 1, 'Cal Client', 'True')", client)
 
         Tick(Service(41, url))
 
@@ -33,6 +36,7 @@ Public Class OutsideTests
         Assert.StartsWith("{""ContractId"":""" & id & """", bodies("Contract"))
         Assert.Equal(3, Db.Table("Select Event From Journal Where EntityId=@p0 And Event In (48, 49, 50)", id).Rows.Count)
         Assert.Equal(False, Db.Scalar("Select Export From Contracts2 Where ContractId=@p0", id))
+        Assert.Equal(True, Db.Scalar("Select Export From Contacts Where ContactId=@p0", client))
     End Sub
 
     <Fact>
@@ -69,6 +73,14 @@ Public Class OutsideTests
         Assert.Equal("New Name", Db.Scalar("Select DisplayName From Contacts Where ContactId=@p0", id))
         Assert.Equal(0, Db.Table("Select * From HotLists Where ObjectId=@p0", id).Rows.Count)
         Assert.Equal(0, Db.Table("Select * From LogItems Where ItemId=@p0", id).Rows.Count)
+
+        ' A stored contact without a candidate row: the candidate update finds no row, and that is logged.
+        Dim lone = NewId("U")
+        Db.Exec("Insert Into Contacts (ContactId, Descriptor, DisplayName) Values (@p0, 2, 'Old Name')", lone)
+        Send(url, New ContactEx With {.ContactId = lone, .Descriptor = 2, .Username = "Admin", .DisplayName = "Lone Name", .DoB = #1990-05-06#, .RegDate = #2026-01-02#})
+        Tick(Service(40, url))
+        Assert.Equal("Lone Name", Db.Scalar("Select DisplayName From Contacts Where ContactId=@p0", lone))
+        Assert.Contains("ContactsImport save error Candidates " & lone, EventLogText())
     End Sub
 
     <Fact>
@@ -119,7 +131,10 @@ Public Class OutsideTests
         Dim seeker = NewId("L"), other = NewId("L")
         Dim folder = "/tmp/gartelix-tests/sharpspring/"
         File.WriteAllText(folder & seeker & ".pdf", "cv of a seeker")
-        File.WriteAllText(folder & "leads.json", JsonConvert.SerializeObject({Lead(seeker, "I am looking for a job"), Lead(other, "I want to hire staff")}))
+        ' A seeker who gave only a name comes first, and the rest of the batch still runs.
+        Dim bare = NewId("L")
+        File.WriteAllText(folder & "leads.json", JsonConvert.SerializeObject({New With {.id = bare, .firstName = "Bea", .lastName = bare, .services_requested_5d8b703ac169b = "looking for a job"},
+            Lead(seeker, "I am looking for a job"), Lead(other, "I want to hire staff")}))
 
         Tick(Service(45, "http://127.0.0.1:28090/api", "", "gx-account", "gx-secret"))
 
@@ -128,6 +143,7 @@ Public Class OutsideTests
         Assert.Equal("Contact imported from SharpSpring", Db.Scalar("Select Subject From LogItems Where ItemId=@p0", contactId))
         Dim ref = Db.Scalar("Select Ref From Attachments Where Id=@p0 And Folder='SharpSpring'", contactId).ToString
         Assert.Equal("cv of a seeker", File.ReadAllText(RRdata.dataDrive & ref))
+        Assert.NotNull(Db.Scalar("Select ContactId From Contacts Where ImportKey=@p0", bare))
         Assert.Null(Db.Scalar("Select ContactId From Contacts Where ImportKey=@p0", other))
         Dim left = File.ReadAllText(folder & "leads.json")
         Assert.DoesNotContain(seeker, left)

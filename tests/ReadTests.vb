@@ -166,6 +166,9 @@ Public Class ReadTests
         Assert.Equal(1, p.GetItemsCount("Contacts", where))
 
         Assert.True(s.SQLNonQuery("Update Contacts Set JobTitle = 'Fitter' Where ContactId = '" & id & "'"))
+        Exec("CREATE TABLE Drop" & id & " (a int)")
+        Assert.False(s.SQLNonQuery("  DROP TABLE Drop" & id))
+        Exec("DROP TABLE Drop" & id)
         Assert.True(s.SetStringItem(New Hashtable From {{"Table", "Contacts"}, {"Column", "Company"}, {"KeyColumn", "ContactId"}, {"Value", "Acme"}, {"Id", id}}))
         Assert.Equal(5, s.IncrementItem("Contacts", id, "HitCount"))
         Dim row = Table("SELECT JobTitle, Company, HitCount FROM Contacts WHERE ContactId = @p0", id).Rows(0)

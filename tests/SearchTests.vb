@@ -179,7 +179,9 @@ Public Class SearchTests
         Try
             Call New RSDatasave1().MenusUpdated()
             ' Germany measures in kilometres: 5.6 km inside 10, 13 km outside (the SQL path would take 16).
-            Assert.Equal({near}, Ids(DBSearch("p", ItemRows(NewId(), {"p", "Proximity-D", "", "10", centre})), near, far))
+            Dim r = DBSearch("p", ItemRows(NewId(), {"p", "Proximity-D", "", "10", centre}))
+            Assert.Equal({near}, Ids(r, near, far))
+            Assert.Equal(6, CInt(r.Rows.Find(near)("Distance")))
         Finally
             Db.Exec("DELETE FROM Settings WHERE SettingsId = @p0", setting)
             Call New RSDatasave1().MenusUpdated()
@@ -202,6 +204,18 @@ Public Class SearchTests
         Assert.Equal({near}, Ids(r, unknown, near, far))
         Assert.Equal(3, CInt(r.Rows.Find(near)("Distance")))
         Assert.Equal(403000, CInt(Db.Scalar("SELECT GridEast FROM Contacts WHERE ContactId = @p0", near)))
+        ' With team rules on, a company search takes only the team's companies.
+        Dim company = NewId(), setting = NewId()
+        Db.Exec("INSERT INTO Companies (CompanyId, CompanyName, GridEast, GridNorth, AccessList) VALUES (@p0, 'Team Ltd', 403000, 304000, 'T7')", company)
+        Db.Exec("INSERT INTO Settings (SettingsId, Id) VALUES (@p0, 105)", setting)
+        Try
+            Call New RSDatasave1().MenusUpdated()
+            r = Remote(Of WDS1)().ProximitySearch(New Hashtable From {{"Database", 0}, {"Radius", 5}, {"Table", "Companies"}, {"CentreCode", centre & " 2BB"}, {"Operator", "<="}, {"TeamCode", "T7"}})
+            Assert.Equal({company}, Ids(r, company))
+        Finally
+            Db.Exec("DELETE FROM Settings WHERE SettingsId = @p0", setting)
+            Call New RSDatasave1().MenusUpdated()
+        End Try
     End Sub
 
     <Fact>
