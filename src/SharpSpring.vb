@@ -269,7 +269,7 @@ Public Class SharpSpring
 
             Dim fileBytes As Byte() = response.RawBytes
 
-            Dim fileExtension As String = url.Substring(url.LastIndexOf("."), 4)
+            Dim fileExtension As String = Path.GetExtension(New Uri(url).AbsolutePath)
             Dim fileName As String = displayName & Date.Today.ToString("ddMMMyy") & fileExtension
             For Each c As Char In Path.GetInvalidFileNameChars()
                 fileName = fileName.Replace(c, "_"c)

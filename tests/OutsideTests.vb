@@ -131,10 +131,13 @@ Public Class OutsideTests
         Dim seeker = NewId("L"), other = NewId("L")
         Dim folder = "/tmp/gartelix-tests/sharpspring/"
         File.WriteAllText(folder & seeker & ".pdf", "cv of a seeker")
+        ' A CV link with a five-letter extension and a query string keeps its file type.
+        Dim wordSeeker = NewId("L")
+        File.WriteAllText(folder & wordSeeker & ".docx", "cv in word")
         ' A seeker who gave only a name comes first, and the rest of the batch still runs.
         Dim bare = NewId("L")
         File.WriteAllText(folder & "leads.json", JsonConvert.SerializeObject({New With {.id = bare, .firstName = "Bea", .lastName = bare, .services_requested_5d8b703ac169b = "looking for a job"},
-            Lead(seeker, "I am looking for a job"), Lead(other, "I want to hire staff")}))
+            Lead(seeker, "I am looking for a job"), Lead(other, "I want to hire staff"), Lead(wordSeeker, "looking for a job", ".docx?dl=1")}))
 
         Tick(Service(45, "http://127.0.0.1:28090/api", "", "gx-account", "gx-secret"))
 
@@ -144,16 +147,19 @@ Public Class OutsideTests
         Dim ref = Db.Scalar("Select Ref From Attachments Where Id=@p0 And Folder='SharpSpring'", contactId).ToString
         Assert.Equal("cv of a seeker", File.ReadAllText(RRdata.dataDrive & ref))
         Assert.NotNull(Db.Scalar("Select ContactId From Contacts Where ImportKey=@p0", bare))
+        Dim wordRef = Db.Scalar("Select a.Ref From Attachments a Join Contacts c On a.Id=c.ContactId Where c.ImportKey=@p0", wordSeeker).ToString
+        Assert.EndsWith(".docx", wordRef)
+        Assert.Equal("cv in word", File.ReadAllText(RRdata.dataDrive & wordRef))
         Assert.Null(Db.Scalar("Select ContactId From Contacts Where ImportKey=@p0", other))
         Dim left = File.ReadAllText(folder & "leads.json")
         Assert.DoesNotContain(seeker, left)
         Assert.Contains(other, left)
     End Sub
 
-    Private Shared Function Lead(id As String, services As String) As Object
+    Private Shared Function Lead(id As String, services As String, Optional cv As String = ".pdf") As Object
         Return New With {.id = id, .firstName = "Lee", .lastName = id, .emailAddress = id & "@example.com", .companyName = "Gx Ltd",
             .services_requested_5d8b703ac169b = services, .sector_5d8b71550f990 = "IT", .location_5db99ea12f464 = "Leeds",
-            .cv_or_portfolio_5d8b719470dc3 = "http://127.0.0.1:28090/" & id & ".pdf"}
+            .cv_or_portfolio_5d8b719470dc3 = "http://127.0.0.1:28090/" & id & cv}
     End Function
 
     ''' <summary>One tick of Timer2's regular (not daily) branch with these Services rows present.</summary>
